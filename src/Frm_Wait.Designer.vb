@@ -1,0 +1,77 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_wait
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label
+
+        Me.GradientPanel1 = New UIComponents.GradientPanel
+        Me.GradientPanel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Font = New System.Drawing.Font("Tahoma", 11.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.Maroon
+        Me.Label1.Location = New System.Drawing.Point(18, 6)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(72, 18)
+        Me.Label1.TabIndex = 24
+        Me.Label1.Text = "Please Wait"
+        '
+        'GradientPanel1
+        '
+        Me.GradientPanel1.BackColor = System.Drawing.Color.Transparent
+        Me.GradientPanel1.BorderColor = System.Drawing.SystemColors.ControlDark
+        Me.GradientPanel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.GradientPanel1.Controls.Add(Me.Label1)
+        Me.GradientPanel1.CornerType = UIComponents.CornerType.Circle
+        Me.GradientPanel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GradientPanel1.Gradient.End = System.Drawing.Color.White
+        Me.GradientPanel1.Gradient.Start = System.Drawing.Color.Silver
+        Me.GradientPanel1.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.ForwardDiagonal
+        Me.GradientPanel1.Location = New System.Drawing.Point(0, 0)
+        Me.GradientPanel1.Name = "GradientPanel1"
+        Me.GradientPanel1.Size = New System.Drawing.Size(282, 50)
+        Me.GradientPanel1.TabIndex = 23
+        '
+        'frm_wait
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(282, 50)
+        Me.Controls.Add(Me.GradientPanel1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.KeyPreview = True
+        Me.Name = "frm_wait"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "frm_wait"
+        Me.GradientPanel1.ResumeLayout(False)
+        Me.GradientPanel1.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GradientPanel1 As UIComponents.GradientPanel
+End Class
