@@ -18,7 +18,7 @@ Public Class frm_Server
     End Sub
     Public Sub SendOption()
         sURL = ""
-        Dim ui As New Webtel.Web.WebUtil.ClsMain
+        Dim ui As New Brasatia.Web.WebUtil.ClsMain
         iNoofUser = ui.GetUserInfo(sURL)
         ui = Nothing
     End Sub
@@ -122,7 +122,7 @@ Public Class frm_Server
     End Sub
 
     Private Sub btn_ApplySetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ApplySetting.Click
-        Dim ui As New Webtel.Web.WebUtil.ClsMain
+        Dim ui As New Brasatia.Web.WebUtil.ClsMain
         Dim xml = ""
         Dim i As Integer = 0
         i = 0

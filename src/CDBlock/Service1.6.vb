@@ -516,7 +516,7 @@ Namespace CDBlock
         '''<remarks/>
         Public Overloads Sub SendAllMailAsync(ByVal DS As System.Data.DataSet, ByVal Subject As String, ByVal Body As String, ByVal userState As Object)
             If (Me.SendAllMailOperationCompleted Is Nothing) Then
-                Me.SendAllMailOperationCompleted = AddressOf Me.OnSendAllMailOperationCompleted
+                Me.SendAllMailOperationCompleted = AddressOf Me.OnSendAllMailCompleted
             End If
             ' No header is attached to this request either. The completion carries no result
             ' value, only Error, Cancelled and UserState.
