@@ -152,7 +152,11 @@ Public Class frm_Server
     End Sub
     
     Private Sub lvwsystem_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles lvwsystem.ItemChecked
-        
+        ' Mono's ListView keeps a tick that ItemCheck refused, so it is taken back here. On .NET a
+        ' refused tick never gets this far.
+        If e.Item.Checked And lvwsystem.CheckedItems.Count > iNoofUser Then
+            e.Item.Checked = False
+        End If
     End Sub
 
     Private Sub lvwsystem_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles lvwsystem.ItemCheck
