@@ -53,34 +53,6 @@ Public Class DataLayerTests
         RemoveFolders()
     End Sub
 
-    ''' <summary>frm_Splash's offline step, its two SQL strings as written there.</summary>
-    Private Shared Sub OfflineCheck()
-        Dim intRegCount As Integer, dblOfflineDays As Double, strSql As String
-        Dim dsReg As DataSet = New WCARDALC.CompanyMaster().GetRegistrationInformation()
-        If dsReg.Tables("RegistrationInfo").Rows.Count > 0 Then
-            intRegCount = CInt(CheckNull(dsReg.Tables("RegistrationInfo").Rows(0)("RegCount"), "0"))
-            dblOfflineDays = CDbl(CheckNull(dsReg.Tables("RegistrationInfo").Rows(0)("RegDays"), "0"))
-        End If
-        dblOfflineDays += 1
-        If intRegCount > 0 Then
-            strSql = "UPDATE RegistrationInfo SET RegDays = " & CStr(dblOfflineDays) & " WHERE RegCount = " & CStr(intRegCount)
-        Else
-            strSql = "INSERT INTO RegistrationInfo (RegDays, RegCount) VALUES (" & CStr(dblOfflineDays) & ", 1)"
-        End If
-        Assert.True(New WCARDALC.CompanyMaster().InsertRegistrationInfo(strSql))
-    End Sub
-
-    <Fact>
-    Public Sub OfflineRegistrationCountInsertsThenUpdatesOneRow()
-        OfflineCheck()
-        OfflineCheck()
-        Dim t As DataTable = New WCARDALC.CompanyMaster().GetRegistrationInformation().Tables("RegistrationInfo")
-        Assert.Equal(1, t.Rows.Count)
-        Assert.Equal(2.0, CDbl(t.Rows(0)("RegDays")))
-        Assert.Equal(1, CInt(t.Rows(0)("RegCount")))
-        Assert.False(New WCARDALC.CompanyMaster().InsertRegistrationInfo("UPDATE NoSuchTable SET x = 1"))
-    End Sub
-
     <Fact>
     Public Sub CompanyListServesBackupAndRestoreColumns()
         Dim id As Integer = AddCompany("ACME", "Acme Trading Ltd", "ali")

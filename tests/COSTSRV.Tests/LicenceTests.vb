@@ -163,15 +163,19 @@ Public Class LicenceTests
     Public Sub OfflineCheck_AddsADayEachRun_AndAt30DaysShowsTheNoticeAndCloses()
         TestDb.Reset()
         Try
-            Assert.True(New WCARDALC.CompanyMaster().InsertRegistrationInfo("INSERT INTO RegistrationInfo (RegDays, RegCount) VALUES (28, 1)"))
             Dim splash As New frm_Splash
             ' tmr_Exit ends the process when it ticks; here it is only watched.
             splash.tmr_Exit.Interval = 3600000
             Dim work As Reflection.MethodInfo = GetType(frm_Splash).GetMethod("bkw_Registration_DoWork", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Using closer As New DialogCloser
-                ' No machine has the internet, so the check takes its offline branch.
+                ' No machine has the internet, so the check takes its offline branch: the first
+                ' run inserts the count, later runs update it.
+                work.Invoke(splash, {splash.bkw_Registration, New ComponentModel.DoWorkEventArgs(Nothing)})
+                Assert.Equal(1.0, OfflineDays())
+                Assert.True(New WCARDALC.CompanyMaster().InsertRegistrationInfo("UPDATE RegistrationInfo SET RegDays = 28"))
                 work.Invoke(splash, {splash.bkw_Registration, New ComponentModel.DoWorkEventArgs(Nothing)})
                 Assert.Equal(29.0, OfflineDays())
+                Assert.Equal(1, New WCARDALC.CompanyMaster().GetRegistrationInformation().Tables("RegistrationInfo").Rows.Count)
                 Assert.False(splash.tmr_Exit.Enabled)
                 Assert.Empty(closer.Said)
 
