@@ -5,9 +5,12 @@ Partial Module Module1
 
     ''' <summary>
     ''' Writes the zip for the given companies: temp.s_20.temp (tables tempassessee and detailzem,
-    ''' with schema) and temp.xml (itemID and com_id of each company). True when written.
+    ''' with schema) and temp.xml (itemID and com_id of each company). True when written. A name
+    ''' without an extension, such as the company's data path that the Backup screen suggests,
+    ''' gets ".zip".
     ''' </summary>
     Public Function ZipFiles72(ByVal fileName As String, ByVal clients As List(Of ClientBackup)) As Boolean
+        If IO.Path.GetExtension(fileName) = "" Then fileName &= ".zip"
         Dim data As New DataSet("temp")
         Dim assessee As DataTable = data.Tables.Add("tempassessee")
         assessee.Columns.Add("ترقيمย่อzemmon", GetType(Integer))

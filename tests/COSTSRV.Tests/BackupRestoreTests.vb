@@ -41,7 +41,8 @@ Public Class BackupRestoreTests
     <Fact>
     Public Sub BackupOfTwoCompaniesListsBothWithLogins()
         Dim clients As New List(Of ClientBackup) From {New ClientBackup With {.CompId = ids(0)}, New ClientBackup With {.CompId = ids(1)}}
-        Assert.True(ZipFiles72(zipPath, clients))
+        ' The suggested name (the company's data path) has no extension: the zip gets ".zip".
+        Assert.True(ZipFiles72(zipPath.Substring(0, zipPath.Length - 4), clients))
         Using form As frm_restoredataBase = LoadBackup(zipPath)
             Assert.Equal(ids(0) & "|ACME|Acme Trading Ltd|ali|ali-pw;" & ids(1) & "|شرکت|شرکت نمونه|reza|reza-pw", Listed(form))
         End Using
