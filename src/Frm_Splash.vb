@@ -309,7 +309,10 @@ Public Class frm_Splash
         Try
             Checkandcrndb()
         Catch ex As Exception
-
+            ev_DbErrorLog("Database check error " & ex.Message)
+            Dim okdb As DialogResult = MessageBox.Show("Database server connection error !" & ControlChars.NewLine & ex.Message, Module1.msgtk, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+            End
         End Try
         Try
             Chk_sqldb()
@@ -1001,7 +1004,7 @@ Public Class frm_Splash
         End Try
         Try
             NotifyIcon1.Dispose()
-            System.Runtime.Remoting.Channels.ChannelServices.UnregisterChannel(New System.Runtime.Remoting.Channels.Http.HttpChannel(NoOfUsers))
+            System.Runtime.Remoting.Channels.ChannelServices.UnregisterChannel(System.Runtime.Remoting.Channels.ChannelServices.GetChannel("http"))
         Catch ex As Exception
         End Try
         Dim prc As Process

@@ -22,6 +22,7 @@ Public Class frm_wait
         ' Oval fits the form's size at load; resizing later keeps the old clip.
         pth.AddEllipse(0, 0, Me.Width, Me.Height)
         Me.Region = New Region(pth)
+        pth.Dispose()
 
     End Sub
 

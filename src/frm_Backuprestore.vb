@@ -28,13 +28,17 @@ Public Class frm_Backuprestore
 
         '-- load ListView 
 
-        BackupRestore = New WCARDALC.BackupRestore_DALC
+        Try
+            BackupRestore = New WCARDALC.BackupRestore_DALC
 
-        ds = BackupRestore.GetDataCompanyList
+            ds = BackupRestore.GetDataCompanyList
 
-        ' The DataSet is disconnected, so ds stays readable after the data access object is
-        ' disposed.
-        BackupRestore.Dispose()
+            ' The DataSet is disconnected, so ds stays readable after the data access object is
+            ' disposed.
+            BackupRestore.Dispose()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, INFORMATION_MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
         LoadCompanyListView()
     End Sub
 
@@ -156,6 +160,9 @@ Public Class frm_Backuprestore
                         frm_wait.Close()
                         Application.DoEvents()
                         MessageBox.Show("پشتیبان گیری با موفقیت انجام شد.", INFORMATION_MSG, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Else
+                        frm_wait.Close()
+                        MessageBox.Show("پشتیبان گیری انجام نشد.", INFORMATION_MSG, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
                 End If
             End If

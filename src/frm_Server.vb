@@ -100,6 +100,8 @@ Public Class frm_Server
             Next
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            Dim res As DialogResult = MessageBox.Show(ex.Message, Msg.Inf, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         
     End Sub
@@ -134,9 +136,10 @@ Public Class frm_Server
 
         If ui.SaveUserInfo(xml) Then
             Dim sysreg As New WCARDALC.ApplicationRegistration_DALC
-            Dim sURL As String = ""
-            ' The list is read back after saving, so the registration records get what was stored.
-            ui.GetUserInfo(sURL)
+            sURL = ""
+            ' The list and the user count are read back after saving, so the registration records
+            ' and a later get system use what was stored.
+            iNoofUser = ui.GetUserInfo(sURL)
 
             sysreg.SetNoofUser(ui.NoofUsers)
             sysreg.SetUserList(sURL)

@@ -60,11 +60,11 @@ Public Class frm_Support
                     ' query strings still match.
                     If urlCurr.Trim.ToUpper.Contains("https://www.lansavia.com/vecost/index.html".Trim.ToUpper) = True Then
                         Dim temp As HtmlElement = WebBrowser1.Document.GetElementById("WebWin_CallWin_CallTable")
-                        For i As Integer = 0 To temp.All.Count - 2
+                        For i As Integer = 0 To temp.All.Count - 1
                             If temp.All(i).InnerText.Trim.ToUpper = "Send Email".Trim.ToUpper() Then
                                 ' Swaps the button's handler for the page's openNewWin pointing at
                                 ' chk.html in the application folder.
-                                temp.All(i).SetAttribute("onclick", "openNewWin('" & Application.StartupPath & "\chk.html')")
+                                temp.All(i).SetAttribute("onclick", "openNewWin('" & (Application.StartupPath & "\chk.html").Replace("\", "\\") & "')")
                             End If
                         Next
                     End If
@@ -92,9 +92,9 @@ Public Class frm_Support
 
                 If urlCurr.Trim.ToUpper.Contains("https://www.lansavia.com/vecost/index.html".Trim.ToUpper) = True Then
                     temp = WebBrowser1.Document.GetElementById("WebWin_CallWin_CallTable")
-                    For i As Integer = 0 To temp.All.Count - 2
+                    For i As Integer = 0 To temp.All.Count - 1
                         If temp.All(i).InnerText.Trim.ToUpper = "Send Option".Trim.ToUpper() Then
-                            temp.All(i).SetAttribute("onclick", "openNewWin('" & Application.StartupPath & "\chk.html')")
+                            temp.All(i).SetAttribute("onclick", "openNewWin('" & (Application.StartupPath & "\chk.html").Replace("\", "\\") & "')")
                         End If
                     Next
                 End If

@@ -54,10 +54,14 @@ Partial Public Class frm_restoredataBase
 
     End Sub
     Private Sub jf_InitForm()
-        jf_backupandrestore_dalc = New BackupRestore_DALC
-        jf_dataset_Company = jf_backupandrestore_dalc.GetDataCompanyList()
-        ' The DALC is released right after the one read it is used for.
-        jf_backupandrestore_dalc.Dispose()
+        Try
+            jf_backupandrestore_dalc = New BackupRestore_DALC
+            jf_dataset_Company = jf_backupandrestore_dalc.GetDataCompanyList()
+            ' The DALC is released right after the one read it is used for.
+            jf_backupandrestore_dalc.Dispose()
+        Catch ex As Exception
+            Dim dr_result As DialogResult = MessageBox.Show(ex.Message.ToString)
+        End Try
         jf_ShowDataCompanyList()
 
 
@@ -141,6 +145,7 @@ Partial Public Class frm_restoredataBase
 
                 jf_backupandrestore_dalc = New BackupRestore_DALC("\data_store")
                 jf_dataset = jf_backupandrestore_dalc.GetTempDataAssessee()
+                jf_backupandrestore_dalc.Dispose()
                 If File.Exists(Application.StartupPath & "\data_store\temp.xml") Then
                     Dim ob_result As XmlReadMode = jf_dataset_UnZip.ReadXml(Application.StartupPath & "\data_store\temp.xml")
                     If Not jf_dataset Is Nothing AndAlso Not jf_dataset_UnZip Is Nothing Then
@@ -156,11 +161,13 @@ Partial Public Class frm_restoredataBase
                             ' is empty, e.g. "findofzemdetailzem = 0".
                             Dim ob_rows_detail() As DataRow = jf_dataset.Tables("detailzem").Select("findofzemdetailzem = " & CleanString(ob_rows(0)("itmefindzem"), "0"))
                             ' jf_InsertData reads SubItems 0 to 4 as id, display name, full name,
-                            ' user and pass, so all five columns must be filled for an item to be
-                            ' restored.
+                            ' user and pass, so all five columns are filled, user and pass empty
+                            ' when the company has no login.
                             If ob_rows_detail.Length > 0 Then
                                 lvw.SubItems.Add(CleanString(ob_rows_detail(0)("anycode"), ""))
                                 lvw.SubItems.Add(CleanString(ob_rows_detail(0)("anymeaning"), ""))
+                            Else
+                                lvw.SubItems.AddRange({"", ""})
                             End If
                         Next
                     End If
@@ -171,6 +178,7 @@ Partial Public Class frm_restoredataBase
                 ' With no temp.s_20.temp, rows come straight from the first table of the temp
                 ' data.
                 jf_dataset = jf_backupandrestore_dalc.GetTempDataAssessee()
+                jf_backupandrestore_dalc.Dispose()
                 jf_backupandrestore_dalc = Nothing
                 lvw_filetorestore.Items.Clear()
                 If Not jf_dataset Is Nothing Then
@@ -183,15 +191,16 @@ Partial Public Class frm_restoredataBase
                             If ob_rows.Length > 0 Then
                                 lvw.SubItems.Add(CleanString(ob_rows(0)("anycode"), ""))
                                 lvw.SubItems.Add(CleanString(ob_rows(0)("anymeaning"), ""))
+                            Else
+                                lvw.SubItems.AddRange({"", ""})
                             End If
                         Next
                     End If
                 End If
             End If
-            ' Any exception while reading is swallowed, so the list may be left partly filled.
             jf_dataset = Nothing
         Catch ex As Exception
-
+            Dim dr_result As DialogResult = MessageBox.Show(ex.Message.ToString)
         End Try
     End Sub
     Private Sub jf_ClearData()
@@ -212,6 +221,7 @@ Partial Public Class frm_restoredataBase
         If lvw_filetorestore.CheckedItems.Count > 0 Then
             For Each item As ListViewItem In lvw_filetorestore.CheckedItems
                 jf_CheckDup = False
+                jf_arl_checkdata.Clear()
                 jf_backup_restore_dalc = New Backup_Restore_Dalc
                 jf_backupandrestore_dalc = New BackupRestore_DALC
                 jf_company_temp = CInt(CleanString(item.SubItems(0).Text, "0"))
@@ -292,6 +302,7 @@ Partial Public Class frm_restoredataBase
                 ' Each item is unchecked even when the user declined both prompts and nothing was
                 ' restored for it.
                 item.Checked = False
+                jf_backupandrestore_dalc.Dispose()
             Next
             ' The temp folder is removed only after every checked item is processed.
             Directory.Delete(Application.StartupPath & "\data_store", True)

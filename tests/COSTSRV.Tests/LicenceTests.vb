@@ -6,6 +6,8 @@ Friend NotInheritable Class DialogCloser
     Implements IDisposable
 
     Public ReadOnly Said As New List(Of String)
+    ''' <summary>When set, the next file dialog is answered with this file name instead of closed.</summary>
+    Public SaveAs As String
     Private ReadOnly tmr As New Timer
 
     Public Sub New()
@@ -21,17 +23,35 @@ Friend NotInheritable Class DialogCloser
         Next
         For Each frm As Form In open
             If frm.Modal Then
+                Dim owner As Object = Member(frm, "owner")
+                If SaveAs IsNot Nothing AndAlso TypeOf owner Is FileDialog Then
+                    CType(Member(owner, "fileNameComboBox"), ComboBox).Text = SaveAs
+                    frm.BeginInvoke(New MethodInvoker(AddressOf CType(Member(owner, "openSaveButton"), Button).PerformClick))
+                    SaveAs = Nothing
+                    Continue For
+                End If
                 Said.Add(frm.GetType().Name & ": " & MessageText(frm))
                 frm.Close()
             End If
         Next
     End Sub
 
+    ''' <summary>A private field of Mono's Windows Forms, Nothing where there is none.</summary>
+    Private Shared Function Member(ByVal target As Object, ByVal name As String) As Object
+        Dim t As Type = target.GetType()
+        Do Until t Is Nothing
+            Dim field As Reflection.FieldInfo = t.GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If field IsNot Nothing Then Return field.GetValue(target)
+            t = t.BaseType
+        Loop
+        Return Nothing
+    End Function
+
     ''' <summary>The message of a Mono message box; the caption of any other form.</summary>
     Private Shared Function MessageText(ByVal frm As Form) As String
-        Dim field As Reflection.FieldInfo = frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        If field Is Nothing Then Return frm.Text
-        Return CStr(field.GetValue(frm))
+        Dim text As Object = Member(frm, "msgbox_text")
+        If text Is Nothing Then Return frm.Text
+        Return CStr(text)
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -118,7 +138,7 @@ Public Class LicenceTests
     End Sub
 
     <Fact>
-    Public Sub ClientList_GetSystem_ListsThisMachine_ThenTheStoredCodesNotFound()
+    Public Sub ClientList_GetSystem_ListsThisMachine_ThenTheStoredCodesNotFound_AsLastApplied()
         Dim host As String = System.Net.Dns.GetHostName().ToUpper()
         Using closer As New DialogCloser
             Dim frm As frm_Server = OpenClientList("<USERCODE>pc-away</USERCODE><USERCODE>" & host.ToLower() & "</USERCODE>")
@@ -127,6 +147,12 @@ Public Class LicenceTests
                 ' The stored code that names this machine is ticked, and the limit refuses it.
                 Assert.Equal({host, "PC-AWAY"}, Listed(frm))
                 Assert.Equal({LimitMessage}, closer.Said.ToArray())
+
+                ' Nothing is ticked, so Apply stores an empty list, which the next listing uses.
+                frm.btn_ApplySetting.PerformClick()
+                frm.btn_getsystem.PerformClick()
+                Assert.Equal({host}, Listed(frm))
+                Assert.Equal({LimitMessage, "MessageBoxForm: Server Setting has been successfully updated."}, closer.Said.ToArray())
             Finally
                 frm.Close()
             End Try
@@ -153,6 +179,16 @@ Public Class LicenceTests
         Finally
             Directory.Delete(folder, True)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Exit_ReleasesTheRemotingChannelThatTheStartRegistered()
+        intiConn()
+        Assert.NotNull(Runtime.Remoting.Channels.ChannelServices.GetChannel("http"))
+        Using splash As New frm_Splash
+            GetType(frm_Splash).GetMethod("ExitToolStripMenuItem_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(splash, {Nothing, EventArgs.Empty})
+        End Using
+        Assert.Null(Runtime.Remoting.Channels.ChannelServices.GetChannel("http"))
     End Sub
 
     Private Shared Function OfflineDays() As Double
