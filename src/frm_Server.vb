@@ -27,8 +27,8 @@ Public Class frm_Server
         Dim bFound As Boolean = (0 <> 0)
         Dim j As Integer = 0
         Dim xml = New Xml.XmlDocument()
-        ' sURL and iNoofUser are filled only by SendOption, so it must run before the form is
-        ' shown.
+        ' sURL and iNoofUser are filled by SendOption (and again by Apply), so it must run before
+        ' the form is shown.
         xml.LoadXml(sURL)
         Dim userlist As Xml.XmlNodeList = xml.GetElementsByTagName("USERCODE")
         lvwsystem.Items.Clear()
