@@ -4,8 +4,8 @@ Public Class frm_Server
 
     Private Delegate Sub SetStatus()
     Private iNoofUser As Integer
-    Private sURL As String = ""
-    Private bLoadSetting As Boolean = (0=1)
+    Private sUserList As String = ""
+    Private bLoadSetting As Boolean = False
 
     Public ReadOnly Property LoadSetting() As Boolean
         Get
@@ -17,25 +17,23 @@ Public Class frm_Server
         InitializeComponent()
     End Sub
     Public Sub SendOption()
-        sURL = ""
+        sUserList = ""
         Dim ui As New Brasatia.Web.WebUtil.ClsMain
-        iNoofUser = ui.GetUserInfo(sURL)
+        iNoofUser = ui.GetUserInfo(sUserList)
         ui = Nothing
     End Sub
 
     Private Sub frm_Server_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim bFound As Boolean = (0 <> 0)
-        Dim j As Integer = 0
         Dim xml = New Xml.XmlDocument()
-        ' sURL and iNoofUser are filled by SendOption (and again by Apply), so it must run before
-        ' the form is shown.
-        xml.LoadXml(sURL)
+        ' sUserList and iNoofUser are filled by SendOption (and again by Apply), so it must run
+        ' before the form is shown.
+        xml.LoadXml(sUserList)
         Dim userlist As Xml.XmlNodeList = xml.GetElementsByTagName("USERCODE")
         lvwsystem.Items.Clear()
         For i As Integer = 0 To userlist.Count - 1
             If userlist(i).InnerText.ToUpper.Trim.Length > 0 Then
                 Dim oli As ListViewItem = lvwsystem.Items.Add(userlist(i).InnerText.ToUpper)
-                oli.Checked = (0 <> 0)
+                oli.Checked = False
             End If
         Next
     End Sub
@@ -48,7 +46,7 @@ Public Class frm_Server
         Me.Close()
     End Sub
 
-    Private Sub TMR1_Tick()
+    Private Sub ListNetworkSystems()
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim gsl As New WebUtilCs.GetSystemList
@@ -70,38 +68,38 @@ Public Class frm_Server
             Me.Cursor = Cursors.Default
             gsl = Nothing
 
-            Dim bFound As Boolean = (0 <> 0)
+            Dim bFound As Boolean = False
             Dim j As Integer = 0
             Dim xml = New Xml.XmlDocument()
-            xml.LoadXml(sURL)
+            xml.LoadXml(sUserList)
             Dim userlist As Xml.XmlNodeList = xml.GetElementsByTagName("USERCODE")
 
 
             ' Each saved code that matches a listed computer, ignoring case, gets ticked. Those
             ' ticks also pass the ItemCheck limit. Codes not on the network are appended unticked.
             For i As Integer = 0 To userlist.Count - 1
-                bFound = (0 <> 0)
+                bFound = False
                 For j = 0 To lvwsystem.Items.Count - 1
                     If userlist(i).InnerText.ToUpper = lvwsystem.Items(j).Text.ToUpper Then
-                        lvwsystem.Items(j).Checked = (1 <> 0)
-                        bFound = (0 = 0)
+                        lvwsystem.Items(j).Checked = True
+                        bFound = True
                         Exit For
                     End If
                 Next
 
                 If Not bFound Then
                     If userlist(i).InnerText.ToUpper.Trim.Length > 0 Then
-                        Dim oli As ListViewItem = lvwsystem.Items.Add(userlist(i).InnerText.ToUpper)
+                        lvwsystem.Items.Add(userlist(i).InnerText.ToUpper)
                         ' After a full inner loop, j equals the item count before the add, so it
                         ' points at the new item.
-                        lvwsystem.Items(j).Checked = (0 <> 0)
+                        lvwsystem.Items(j).Checked = False
                     End If
                 End If
             Next
 
         Catch ex As Exception
             Me.Cursor = Cursors.Default
-            Dim res As DialogResult = MessageBox.Show(ex.Message, Msg.Inf, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, Msg.Inf, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         
     End Sub
@@ -117,18 +115,16 @@ Public Class frm_Server
             End If
         Next
         lvwsystem.Items.Add(txt_systemname.Text.Trim.ToUpper)
-        ' After a full loop, lp points at the item just added. The value 1 becomes True, and
-        ' ItemCheck may still refuse the tick.
-        lvwsystem.Items(lp).Checked = 1
+        ' After a full loop, lp points at the item just added. ItemCheck may still refuse the
+        ' tick.
+        lvwsystem.Items(lp).Checked = True
         txt_systemname.Text = ""
     End Sub
 
     Private Sub btn_ApplySetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ApplySetting.Click
         Dim ui As New Brasatia.Web.WebUtil.ClsMain
         Dim xml = ""
-        Dim i As Integer = 0
-        i = 0
-        For i = 0 To lvwsystem.Items.Count - 1
+        For i As Integer = 0 To lvwsystem.Items.Count - 1
             If lvwsystem.Items(i).Checked Then
                 xml = xml & "<USERCODE>" & lvwsystem.Items(i).Text & "</USERCODE>"
             End If
@@ -136,16 +132,16 @@ Public Class frm_Server
 
         If ui.SaveUserInfo(xml) Then
             Dim sysreg As New WCARDALC.ApplicationRegistration_DALC
-            sURL = ""
+            sUserList = ""
             ' The list and the user count are read back after saving, so the registration records
             ' and a later get system use what was stored.
-            iNoofUser = ui.GetUserInfo(sURL)
+            iNoofUser = ui.GetUserInfo(sUserList)
 
             sysreg.SetNoofUser(ui.NoofUsers)
-            sysreg.SetUserList(sURL)
+            sysreg.SetUserList(sUserList)
             sysreg = Nothing
 
-            Dim res As DialogResult = MessageBox.Show("Server Setting has been successfully updated.", Msg.Inf, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Server Setting has been successfully updated.", Msg.Inf, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
         ui = Nothing
     End Sub
@@ -177,7 +173,7 @@ Public Class frm_Server
     Private Sub btn_getsystem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_getsystem.Click
         ' Lets the button repaint before the blocking network listing.
         Application.DoEvents()
-        TMR1_Tick()
+        ListNetworkSystems()
         Application.DoEvents()
     End Sub
 End Class
