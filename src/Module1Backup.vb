@@ -9,7 +9,7 @@ Partial Module Module1
     ''' without an extension, such as the company's data path that the Backup screen suggests,
     ''' gets ".zip".
     ''' </summary>
-    Public Function ZipFiles72(ByVal fileName As String, ByVal clients As List(Of ClientBackup)) As Boolean
+    Public Function ZipFiles(ByVal fileName As String, ByVal clients As List(Of ClientBackup)) As Boolean
         If IO.Path.GetExtension(fileName) = "" Then fileName &= ".zip"
         Dim data As New DataSet("temp")
         Dim assessee As DataTable = data.Tables.Add("tempassessee")

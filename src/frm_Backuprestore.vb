@@ -24,7 +24,7 @@ Public Class frm_Backuprestore
         BackgroundWorker1.RunWorkerAsync()
     End Sub
 
-    Private Sub ThsWorkerDoWork()
+    Private Sub LoadCompanyList()
 
         '-- load ListView 
 
@@ -70,10 +70,9 @@ Public Class frm_Backuprestore
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             If InvokeRequired Then
-                Dim D As New BackupControlCallback(AddressOf ThsWorkerDoWork)
-                Invoke(D)
+                Invoke(New BackupControlCallback(AddressOf LoadCompanyList))
             Else
-                Dim AR As IAsyncResult = BeginInvoke(New BackupControlCallback(AddressOf ThsWorkerDoWork))
+                BeginInvoke(New BackupControlCallback(AddressOf LoadCompanyList))
             End If
         Catch ex As Exception
 
@@ -105,7 +104,6 @@ Public Class frm_Backuprestore
             ' The list is rebuilt from scratch on each call, so items unchecked since the last
             ' backup drop out.
             ClientBackupList = New List(Of ClientBackup)
-            Client_Backup = New ClientBackup
 
             For Each LVSelectedItem As ListViewItem In lvw_Backup.CheckedItems
                 Client_Backup = New ClientBackup
@@ -139,15 +137,15 @@ Public Class frm_Backuprestore
 
     Private Sub btn_Backup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Backup.Click
 
-        Dim FolderDialog As New SaveFileDialog
+        Dim SaveDialog As New SaveFileDialog
 
-        FolderDialog.Title = "انتخاب پوشه برای بکاپ"
-        FolderDialog.InitialDirectory = System.Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
+        SaveDialog.Title = "انتخاب پوشه برای بکاپ"
+        SaveDialog.InitialDirectory = System.Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
 
         If Me.lvw_Backup.CheckedItems.Count > 0 Then
             ' The suggested file name is the database path of the first checked company only.
-            FolderDialog.FileName = Me.lvw_Backup.CheckedItems.Item(0).SubItems.Item(2).Text
-            If FolderDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            SaveDialog.FileName = Me.lvw_Backup.CheckedItems.Item(0).SubItems.Item(2).Text
+            If SaveDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
                 If CheckListViewSelectedItem() Then
 
@@ -156,7 +154,7 @@ Public Class frm_Backuprestore
                     ' The zip runs on the UI thread, so DoEvents lets the wait window paint before
                     ' that blocking call.
                     Application.DoEvents()
-                    If ZipFiles72(FolderDialog.FileName, ClientBackupList) = True Then
+                    If ZipFiles(SaveDialog.FileName, ClientBackupList) = True Then
                         frm_wait.Close()
                         Application.DoEvents()
                         MessageBox.Show("پشتیبان گیری با موفقیت انجام شد.", INFORMATION_MSG, MessageBoxButtons.OK, MessageBoxIcon.Information)

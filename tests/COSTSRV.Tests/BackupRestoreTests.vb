@@ -1,5 +1,5 @@
 ''' <summary>
-''' The backup zip written by ZipFiles72, read back and restored by frm_restoredataBase's own
+''' The backup zip written by ZipFiles, read back and restored by frm_restoredataBase's own
 ''' private code (jf_check_data, jf_InsertData), reached through reflection.
 ''' </summary>
 Public Class BackupRestoreTests
@@ -42,7 +42,7 @@ Public Class BackupRestoreTests
     Public Sub BackupOfTwoCompaniesListsBothWithLogins()
         Dim clients As New List(Of ClientBackup) From {New ClientBackup With {.CompId = ids(0)}, New ClientBackup With {.CompId = ids(1)}}
         ' The suggested name (the company's data path) has no extension: the zip gets ".zip".
-        Assert.True(ZipFiles72(zipPath.Substring(0, zipPath.Length - 4), clients))
+        Assert.True(ZipFiles(zipPath.Substring(0, zipPath.Length - 4), clients))
         Using form As frm_restoredataBase = LoadBackup(zipPath)
             Assert.Equal(ids(0) & "|ACME|Acme Trading Ltd|ali|ali-pw;" & ids(1) & "|شرکت|شرکت نمونه|reza|reza-pw", Listed(form))
         End Using
@@ -54,7 +54,7 @@ Public Class BackupRestoreTests
         Dim noLogin As Integer = CInt(Query("SELECT MAX(com_id) FROM Company").Rows(0)(0))
         Directory.CreateDirectory(Application.StartupPath & "\DataFile\" & noLogin)
         File.WriteAllText(Application.StartupPath & "\DataFile\" & noLogin & "\s_20.temp", "data of " & noLogin)
-        Assert.True(ZipFiles72(zipPath, New List(Of ClientBackup) From {New ClientBackup With {.CompId = ids(1)}, New ClientBackup With {.CompId = noLogin}}))
+        Assert.True(ZipFiles(zipPath, New List(Of ClientBackup) From {New ClientBackup With {.CompId = ids(1)}, New ClientBackup With {.CompId = noLogin}}))
         Using form As frm_restoredataBase = LoadBackup(zipPath)
             For Each item As ListViewItem In form.lvw_filetorestore.Items
                 item.Checked = True
