@@ -60,7 +60,7 @@ Partial Public Class frm_restoredataBase
             ' The DALC is released right after the one read it is used for.
             jf_backupandrestore_dalc.Dispose()
         Catch ex As Exception
-            Dim dr_result As DialogResult = MessageBox.Show(ex.Message.ToString)
+            MessageBox.Show(ex.Message)
         End Try
         jf_ShowDataCompanyList()
 
@@ -124,14 +124,14 @@ Partial Public Class frm_restoredataBase
                 Directory.Delete(Application.StartupPath & "\data_store", True)
                 Directory.CreateDirectory(Application.StartupPath & "\data_store")
             Else
-                Dim DirectorysBAK As DirectoryInfo = Directory.CreateDirectory(Application.StartupPath & "\data_store")
+                Directory.CreateDirectory(Application.StartupPath & "\data_store")
             End If
             Try
                 ' A failed copy only shows the message. The unzip and read steps below still run
                 ' on whatever is in data_store.
                 File.Copy(jf_str_savedata, Application.StartupPath & "\data_store\temp.zip", True)
             Catch ex As Exception
-                Dim dr_result As DialogResult = MessageBox.Show(ex.Message.ToString)
+                MessageBox.Show(ex.Message)
             End Try
 
             '================  UnZip  =================
@@ -147,7 +147,7 @@ Partial Public Class frm_restoredataBase
                 jf_dataset = jf_backupandrestore_dalc.GetTempDataAssessee()
                 jf_backupandrestore_dalc.Dispose()
                 If File.Exists(Application.StartupPath & "\data_store\temp.xml") Then
-                    Dim ob_result As XmlReadMode = jf_dataset_UnZip.ReadXml(Application.StartupPath & "\data_store\temp.xml")
+                    jf_dataset_UnZip.ReadXml(Application.StartupPath & "\data_store\temp.xml")
                     If Not jf_dataset Is Nothing AndAlso Not jf_dataset_UnZip Is Nothing Then
                         lvw_filetorestore.Items.Clear()
                         For Each row As DataRow In jf_dataset_UnZip.Tables(0).Rows
@@ -200,7 +200,7 @@ Partial Public Class frm_restoredataBase
             End If
             jf_dataset = Nothing
         Catch ex As Exception
-            Dim dr_result As DialogResult = MessageBox.Show(ex.Message.ToString)
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub jf_ClearData()
@@ -311,7 +311,7 @@ Partial Public Class frm_restoredataBase
             ' Reloads lvw_list so later duplicate checks see the new companies. jf_on_startForm is
             ' already True, so the file dialog does not reopen.
             jf_InitForm()
-            Dim Rs As DialogResult = MessageBox.Show("Restore สำเร็จแล้ว " & "", HelpClass.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Restore สำเร็จแล้ว ", HelpClass.ProgramName, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         End If
 
@@ -336,7 +336,7 @@ Partial Public Class frm_restoredataBase
         ' Each company adds three entries to jf_arl_checkdata in the order CompanyList, Login,
         ' AsseesseeLogin. A fresh object replaces each one so that the list never holds the same
         ' instance twice.
-        Dim index As Integer = jf_arl_checkdata.Add(zu_ob_company)
+        jf_arl_checkdata.Add(zu_ob_company)
         zu_ob_company = New WCAREntity.CompanyList
     End Sub
 
@@ -389,7 +389,7 @@ Partial Public Class frm_restoredataBase
 
     Private Sub btn_Backup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Backup.Click
         If lvw_filetorestore.CheckedItems.Count > 0 Then
-            Dim cmdBackup As Boolean = jf_InsertData()
+            jf_InsertData()
         End If
     End Sub
     Private Function FindCusData(ByVal vl_txt As String) As Boolean
