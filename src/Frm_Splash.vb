@@ -84,7 +84,7 @@ Public Class frm_Splash
     Private Sub Start_Scheduler()
         If File.Exists(Application.StartupPath + "\Scheduler.exe") Then
             Try
-                Dim prcScheduler As Process = Process.Start(Application.StartupPath + "\Scheduler.exe")
+                Process.Start(Application.StartupPath + "\Scheduler.exe")
             Catch ex As Exception
                 ev_DbErrorLog("Error in starting scheduler " + ex.Message.ToString())
             End Try
@@ -362,7 +362,7 @@ Public Class frm_Splash
             If strObjServer.MoveServerFile() Then
                 strPth = Application.StartupPath.Trim.Substring(0, Application.StartupPath.LastIndexOf("\")) + "\DBCheck.exe"
                 If File.Exists(strPth) Then
-                    Dim ShPrcId As Integer = Shell(strPth, AppWinStyle.NormalFocus, False, 0)
+                    Shell(strPth, AppWinStyle.NormalFocus, False, 0)
                 End If
                 End
             End If
@@ -715,7 +715,7 @@ Public Class frm_Splash
         tmr_update.Enabled = True
     End Sub
 
-    Private Sub Getlastregistration()
+    Private Sub DownloadUpdateInfo()
         Try
             Dim strDest As String
             Dim strUrl As String = ""
@@ -735,48 +735,46 @@ Public Class frm_Splash
         End Try
     End Sub
     Private Function CheckUpdateVersion() As Boolean
-        Dim verdata2 As XmlDocument
-        Dim verdatacloase As XmlDocument
-        Dim verdataLocal As XmlNodeList
-        Dim verdata As XmlNodeList
-        Dim mainappath As String = Application.StartupPath & "\rgversion.xml"
-        Dim chkupdm As Integer
-        Dim subversion As Integer
-        Dim updatepath As String = Application.StartupPath & "\Update\Brasatia.xml"
-        verdatacloase = New XmlDocument
-        verdata2 = New XmlDocument
-        Dim chkupdb As Integer
-        Dim subversion2 As Integer
+        Dim localDoc As XmlDocument
+        Dim updateDoc As XmlDocument
+        Dim localNodes As XmlNodeList
+        Dim updateNodes As XmlNodeList
+        Dim localPath As String = Application.StartupPath & "\rgversion.xml"
+        Dim localMain As Integer
+        Dim updateMain As Integer
+        Dim updatePath As String = Application.StartupPath & "\Update\Brasatia.xml"
+        updateDoc = New XmlDocument
+        localDoc = New XmlDocument
+        Dim localSub As Integer
+        Dim updateSub As Integer
 
         Try
-            verdatacloase.Load(updatepath)
+            updateDoc.Load(updatePath)
         Catch ex As Exception
             Return False
         End Try
         Try
-            verdata2.Load(mainappath)
+            localDoc.Load(localPath)
         Catch ex As Exception
             Return False
         End Try
-        verdata = verdatacloase.GetElementsByTagName("Mainversion")
-        subversion = Integer.Parse(verdata(0).InnerText)
-        verdata = verdatacloase.GetElementsByTagName("Subversion")
-        subversion2 = Integer.Parse(verdata(0).InnerText)
+        updateNodes = updateDoc.GetElementsByTagName("Mainversion")
+        updateMain = Integer.Parse(updateNodes(0).InnerText)
+        updateNodes = updateDoc.GetElementsByTagName("Subversion")
+        updateSub = Integer.Parse(updateNodes(0).InnerText)
 
-        verdataLocal = verdata2.GetElementsByTagName("Mainversion")
-        chkupdm = Integer.Parse(verdataLocal(0).InnerText)
-        verdataLocal = verdata2.GetElementsByTagName("Subversion")
-        chkupdb = Integer.Parse(verdataLocal(0).InnerText)
+        localNodes = localDoc.GetElementsByTagName("Mainversion")
+        localMain = Integer.Parse(localNodes(0).InnerText)
+        localNodes = localDoc.GetElementsByTagName("Subversion")
+        localSub = Integer.Parse(localNodes(0).InnerText)
 
-        If chkupdm < subversion Or chkupdm = subversion And chkupdb < subversion2 Then
+        If localMain < updateMain Or localMain = updateMain And localSub < updateSub Then
             Try
-                Dim rcdupd As New Process()
-                rcdupd = New Process
-                rcdupd.StartInfo.FileName = Application.StartupPath & "\SubVerUpdate.exe"
-                rcdupd.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-                Dim reconfig As Boolean
-                reconfig = rcdupd.Start
-                rcdupd.WaitForExit()
+                Dim updater As New Process()
+                updater.StartInfo.FileName = Application.StartupPath & "\SubVerUpdate.exe"
+                updater.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+                updater.Start()
+                updater.WaitForExit()
             Catch ex As Exception
             End Try
         End If
@@ -993,7 +991,7 @@ Public Class frm_Splash
         If File.Exists(Application.StartupPath + "\RemoteSupport.exe") Then
             Process.Start(Application.StartupPath + "\RemoteSupport.exe")
         Else
-            Dim dlgRes As DialogResult = MessageBox.Show("Remote support application is not available.", Module1.msgtk, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Remote support application is not available.", Module1.msgtk, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
     End Sub
 
@@ -1012,7 +1010,7 @@ Public Class frm_Splash
         Try
             prcList = Process.GetProcessesByName("COSTSRV")
             For Each prc In prcList
-                Dim blnClosed As Boolean = prc.CloseMainWindow()
+                prc.CloseMainWindow()
                 If Not prc.HasExited Then
                     prc.Kill()
                 End If
@@ -1025,9 +1023,8 @@ Public Class frm_Splash
 
     End Sub
     Private Sub AboutUsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutUsToolStripMenuItem.Click
-        Dim Frm_About = New frm_About
-        Dim dlgrs As DialogResult
-        dlgrs = Frm_About.ShowDialog
+        Dim fAbout As New frm_About
+        fAbout.ShowDialog()
     End Sub
     Private Sub ClientListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClientListToolStripMenuItem.Click
         Dim fServer As New frm_Server
