@@ -4,7 +4,7 @@ Public Class Frm_NotifyRegistration
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         Me.Close()
     End Sub
-    Private Sub frm_NotifyAboutUs_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_NotifyRegistration_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         total_screen_width = Screen.GetWorkingArea(Me).Width
         total_screen_height = Screen.GetWorkingArea(Me).Height
         Me.Location = New Point(total_screen_width - Me.Width, total_screen_height - Val(";@M"))

@@ -85,7 +85,7 @@ Public Class frm_Support
     ''' Only works after a page has been recorded in urlCurr; targets the "Send Option" button
     ''' instead.
     ''' </summary>
-    Private Sub btnSelectTeam_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         Try
             If urlCurr.Trim.Length > 0 Then
                 Dim temp As HtmlElement

@@ -1,5 +1,4 @@
 Option Explicit On
-Imports WebControl.WebConn
 ''' <summary>
 ''' Application-wide state read by every form; theme and colours start from the Globalization
 ''' defaults.
