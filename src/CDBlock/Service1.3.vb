@@ -8,41 +8,11 @@ Namespace CDBlock
     Partial Public Class Service1
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
-        ''' <summary>
-        ''' Each of these fields caches the completion delegate for one asynchronous operation. It
-        ''' is created on the first call of that operation's Async overload and reused afterwards,
-        ''' so repeated calls do not allocate a new delegate. If two threads race on the first call,
-        ''' both create equivalent delegates and either one works.
-        ''' </summary>
-        Private ms As System.Threading.SendOrPostCallback
-        
-        Private mt As System.Threading.SendOrPostCallback
-        
-        Private mu As System.Threading.SendOrPostCallback
-        
-        Private mv As System.Threading.SendOrPostCallback
-        
-        Private mw As System.Threading.SendOrPostCallback
-        
-        Private mx As System.Threading.SendOrPostCallback
-        
-        Private my As System.Threading.SendOrPostCallback
-        
-        Private mz As System.Threading.SendOrPostCallback
-        
-        Private na As System.Threading.SendOrPostCallback
-        
-        Private nb As System.Threading.SendOrPostCallback
-        
-        Private nc As System.Threading.SendOrPostCallback
-        
-        Private nd As System.Threading.SendOrPostCallback
-        
-        Private ne As System.Threading.SendOrPostCallback
-        
-        Private nf As System.Threading.SendOrPostCallback
-        
-        Private ng As System.Threading.SendOrPostCallback
+        ' Each Async overload here caches its completion delegate in its operation's own
+        ' <Operation>OperationCompleted field, declared in Service1.vb. The delegate is created on
+        ' the first call of that operation's Async overload and reused afterwards, so repeated
+        ' calls do not allocate a new delegate. If two threads race on the first call, both create
+        ' equivalent delegates and either one works.
         
         '''<remarks/>
         Public Overloads Sub ActivateSMSServiceDealerAsync(ByVal ContactName As String, ByVal CompanyName As String, ByVal Address As String, ByVal City As String, ByVal State As String, ByVal PinCode As String, ByVal Ph1 As String, ByVal Ph2 As String, ByVal Mobile As String, ByVal Email As String, ByVal ProductFrom As String, ByVal CDKey1 As String, ByVal CDKey2 As String, ByVal CDKey3 As String)
@@ -56,15 +26,15 @@ Namespace CDBlock
         Public Overloads Sub ActivateSMSServiceDealerAsync(ByVal ContactName As String, ByVal CompanyName As String, ByVal Address As String, ByVal City As String, ByVal State As String, ByVal PinCode As String, ByVal Ph1 As String, ByVal Ph2 As String, ByVal Mobile As String, ByVal Email As String, ByVal ProductFrom As String, ByVal CDKey1 As String, ByVal CDKey2 As String, ByVal CDKey3 As String, ByVal userState As Object)
             ' This is lazy initialisation of the cached delegate. It must happen before
             ' InvokeAsync because the base class is handed the field's current value.
-            If (Me.ms Is Nothing) Then
-                Me.ms = AddressOf Me.OnActivateSMSServiceDealerOperationCompleted
+            If (Me.ActivateSMSServiceDealerOperationCompleted Is Nothing) Then
+                Me.ActivateSMSServiceDealerOperationCompleted = AddressOf Me.OnActivateSMSServiceDealerOperationCompleted
             End If
             ' The values in the array must follow the order of the parameters of the
             ' ActivateSMSServiceDealer method in this class. The base class reads the SOAP
             ' metadata from that method by name, so renaming the method without changing this
             ' string breaks the call. The completion delegate runs on the synchronization context
             ' current at this call, which is the UI thread when called from a form.
-            Me.InvokeAsync("ActivateSMSServiceDealer", New Object() {ContactName, CompanyName, Address, City, State, PinCode, Ph1, Ph2, Mobile, Email, ProductFrom, CDKey1, CDKey2, CDKey3}, Me.ms, userState)
+            Me.InvokeAsync("ActivateSMSServiceDealer", New Object() {ContactName, CompanyName, Address, City, State, PinCode, Ph1, Ph2, Mobile, Email, ProductFrom, CDKey1, CDKey2, CDKey3}, Me.ActivateSMSServiceDealerOperationCompleted, userState)
         End Sub
         
         ''' <summary>
@@ -101,12 +71,12 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub test11Async(ByVal userState As Object)
-            If (Me.mt Is Nothing) Then
-                Me.mt = AddressOf Me.OntestOperationCompleted
+            If (Me.test11OperationCompleted Is Nothing) Then
+                Me.test11OperationCompleted = AddressOf Me.OntestOperationCompleted
             End If
             ' "test11" names the synchronous method above, not the handler. The handler is named
             ' OntestOperationCompleted, so a search for test11 does not find it.
-            Me.InvokeAsync("test11", New Object(-1) {}, Me.mt, userState)
+            Me.InvokeAsync("test11", New Object(-1) {}, Me.test11OperationCompleted, userState)
         End Sub
         
         Private Sub OntestOperationCompleted(ByVal e As Object)
@@ -137,10 +107,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub setDNDSMSServiceAsync(ByVal CompanyID As Double, ByVal UserName As String, ByVal userState As Object)
-            If (Me.mu Is Nothing) Then
-                Me.mu = AddressOf Me.OnsetDNDSMSServiceOperationCompleted
+            If (Me.setDNDSMSServiceOperationCompleted Is Nothing) Then
+                Me.setDNDSMSServiceOperationCompleted = AddressOf Me.OnsetDNDSMSServiceOperationCompleted
             End If
-            Me.InvokeAsync("setDNDSMSService", New Object() {CompanyID, UserName}, Me.mu, userState)
+            Me.InvokeAsync("setDNDSMSService", New Object() {CompanyID, UserName}, Me.setDNDSMSServiceOperationCompleted, userState)
         End Sub
         
         Private Sub OnsetDNDSMSServiceOperationCompleted(ByVal e As Object)
@@ -167,10 +137,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub removeDNDSMSServiceAsync(ByVal CompanyID As Double, ByVal UserName As String, ByVal userState As Object)
-            If (Me.mv Is Nothing) Then
-                Me.mv = AddressOf Me.OnremoveDNDSMSServiceOperationCompleted
+            If (Me.removeDNDSMSServiceOperationCompleted Is Nothing) Then
+                Me.removeDNDSMSServiceOperationCompleted = AddressOf Me.OnremoveDNDSMSServiceOperationCompleted
             End If
-            Me.InvokeAsync("removeDNDSMSService", New Object() {CompanyID, UserName}, Me.mv, userState)
+            Me.InvokeAsync("removeDNDSMSService", New Object() {CompanyID, UserName}, Me.removeDNDSMSServiceOperationCompleted, userState)
         End Sub
         
         Private Sub OnremoveDNDSMSServiceOperationCompleted(ByVal e As Object)
@@ -197,10 +167,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub getAllDNDActivatedCompanyAsync(ByVal userState As Object)
-            If (Me.mw Is Nothing) Then
-                Me.mw = AddressOf Me.OngetAllDNDActivatedCompanyOperationCompleted
+            If (Me.getAllDNDActivatedCompanyOperationCompleted Is Nothing) Then
+                Me.getAllDNDActivatedCompanyOperationCompleted = AddressOf Me.OngetAllDNDActivatedCompanyOperationCompleted
             End If
-            Me.InvokeAsync("getAllDNDActivatedCompany", New Object(-1) {}, Me.mw, userState)
+            Me.InvokeAsync("getAllDNDActivatedCompany", New Object(-1) {}, Me.getAllDNDActivatedCompanyOperationCompleted, userState)
         End Sub
         
         Private Sub OngetAllDNDActivatedCompanyOperationCompleted(ByVal e As Object)
@@ -227,10 +197,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub CheckLastRegistrationAsync(ByVal CdKey As String, ByVal RegKey As String, ByVal userState As Object)
-            If (Me.mx Is Nothing) Then
-                Me.mx = AddressOf Me.OnCheckLastRegistrationOperationCompleted
+            If (Me.CheckLastRegistrationOperationCompleted Is Nothing) Then
+                Me.CheckLastRegistrationOperationCompleted = AddressOf Me.OnCheckLastRegistrationOperationCompleted
             End If
-            Me.InvokeAsync("CheckLastRegistration", New Object() {CdKey, RegKey}, Me.mx, userState)
+            Me.InvokeAsync("CheckLastRegistration", New Object() {CdKey, RegKey}, Me.CheckLastRegistrationOperationCompleted, userState)
         End Sub
         
         Private Sub OnCheckLastRegistrationOperationCompleted(ByVal e As Object)
@@ -257,10 +227,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub CheckCDKeyAsync(ByVal CdKey As String, ByVal userState As Object)
-            If (Me.my Is Nothing) Then
-                Me.my = AddressOf Me.OnCheckCDKeyOperationCompleted
+            If (Me.CheckCDKeyOperationCompleted Is Nothing) Then
+                Me.CheckCDKeyOperationCompleted = AddressOf Me.OnCheckCDKeyOperationCompleted
             End If
-            Me.InvokeAsync("CheckCDKey", New Object() {CdKey}, Me.my, userState)
+            Me.InvokeAsync("CheckCDKey", New Object() {CdKey}, Me.CheckCDKeyOperationCompleted, userState)
         End Sub
         
         Private Sub OnCheckCDKeyOperationCompleted(ByVal e As Object)
@@ -286,13 +256,13 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub testSMSAsync(ByVal CompanyID As Short, ByVal MobileDetail As String, ByVal AdminId As Double, ByVal TextMsg As String, ByVal sender As String, ByVal RelianceSenderNo As String, ByVal Salutation As String, ByVal userState As Object)
-            If (Me.mz Is Nothing) Then
-                Me.mz = AddressOf Me.OntestSMSOperationCompleted
+            If (Me.testSMSOperationCompleted Is Nothing) Then
+                Me.testSMSOperationCompleted = AddressOf Me.OntestSMSOperationCompleted
             End If
             ' If userState is not Nothing, it must be unique among this instance's pending
             ' asynchronous calls. The base class uses it as the key for tracking and for
             ' CancelAsync, and rejects a duplicate while the first call is still pending.
-            Me.InvokeAsync("testSMS", New Object() {CompanyID, MobileDetail, AdminId, TextMsg, sender, RelianceSenderNo, Salutation}, Me.mz, userState)
+            Me.InvokeAsync("testSMS", New Object() {CompanyID, MobileDetail, AdminId, TextMsg, sender, RelianceSenderNo, Salutation}, Me.testSMSOperationCompleted, userState)
         End Sub
         
         Private Sub OntestSMSOperationCompleted(ByVal e As Object)
@@ -319,10 +289,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub getDomainDetailAsync(ByVal DomainName As String, ByVal userState As Object)
-            If (Me.na Is Nothing) Then
-                Me.na = AddressOf Me.OngetDomainDetailOperationCompleted
+            If (Me.getDomainDetailOperationCompleted Is Nothing) Then
+                Me.getDomainDetailOperationCompleted = AddressOf Me.OngetDomainDetailOperationCompleted
             End If
-            Me.InvokeAsync("getDomainDetail", New Object() {DomainName}, Me.na, userState)
+            Me.InvokeAsync("getDomainDetail", New Object() {DomainName}, Me.getDomainDetailOperationCompleted, userState)
         End Sub
         
         Private Sub OngetDomainDetailOperationCompleted(ByVal e As Object)
@@ -349,12 +319,13 @@ Namespace CDBlock
 
         '''<remarks/>
         Public Overloads Sub getManAsync(ByVal txt As String, ByVal userState As Object)
-            ' The nb field is used only for getMan. It is separate from nc for getManNew, so the
-            ' two operations never share a completion handler.
-            If (Me.nb Is Nothing) Then
-                Me.nb = AddressOf Me.OngetManOperationCompleted
+            ' The getManOperationCompleted field is used only for getMan. It is separate from
+            ' getManNewOperationCompleted for getManNew, so the two operations never share a
+            ' completion handler.
+            If (Me.getManOperationCompleted Is Nothing) Then
+                Me.getManOperationCompleted = AddressOf Me.OngetManOperationCompleted
             End If
-            Me.InvokeAsync("getMan", New Object() {txt}, Me.nb, userState)
+            Me.InvokeAsync("getMan", New Object() {txt}, Me.getManOperationCompleted, userState)
         End Sub
 
         Private Sub OngetManOperationCompleted(ByVal e As Object)
@@ -379,10 +350,10 @@ Namespace CDBlock
 
         '''<remarks/>
         Public Overloads Sub getManNewAsync(ByVal txt As String, ByVal userState As Object)
-            If (Me.nc Is Nothing) Then
-                Me.nc = AddressOf Me.OngetManNewOperationCompleted
+            If (Me.getManNewOperationCompleted Is Nothing) Then
+                Me.getManNewOperationCompleted = AddressOf Me.OngetManNewOperationCompleted
             End If
-            Me.InvokeAsync("getManNew", New Object() {txt}, Me.nc, userState)
+            Me.InvokeAsync("getManNew", New Object() {txt}, Me.getManNewOperationCompleted, userState)
         End Sub
 
         Private Sub OngetManNewOperationCompleted(ByVal e As Object)
@@ -409,10 +380,10 @@ Namespace CDBlock
 
         '''<remarks/>
         Public Overloads Sub getSMSSenderNameAsync(ByVal CompanyID As Short, ByVal Place As Short, ByVal userState As Object)
-            If (Me.nd Is Nothing) Then
-                Me.nd = AddressOf Me.OngetSMSSenderNameOperationCompleted
+            If (Me.getSMSSenderNameOperationCompleted Is Nothing) Then
+                Me.getSMSSenderNameOperationCompleted = AddressOf Me.OngetSMSSenderNameOperationCompleted
             End If
-            Me.InvokeAsync("getSMSSenderName", New Object() {CompanyID, Place}, Me.nd, userState)
+            Me.InvokeAsync("getSMSSenderName", New Object() {CompanyID, Place}, Me.getSMSSenderNameOperationCompleted, userState)
         End Sub
 
         Private Sub OngetSMSSenderNameOperationCompleted(ByVal e As Object)
@@ -440,10 +411,10 @@ Namespace CDBlock
 
         '''<remarks/>
         Public Overloads Sub setSMSSenderNameAsync(ByVal SenderName As String, ByVal MobileNumber As String, ByVal CompanyID As Short, ByVal Place As Short, ByVal userState As Object)
-            If (Me.ne Is Nothing) Then
-                Me.ne = AddressOf Me.OnsetSMSSenderNameOperationCompleted
+            If (Me.setSMSSenderNameOperationCompleted Is Nothing) Then
+                Me.setSMSSenderNameOperationCompleted = AddressOf Me.OnsetSMSSenderNameOperationCompleted
             End If
-            Me.InvokeAsync("setSMSSenderName", New Object() {SenderName, MobileNumber, CompanyID, Place}, Me.ne, userState)
+            Me.InvokeAsync("setSMSSenderName", New Object() {SenderName, MobileNumber, CompanyID, Place}, Me.setSMSSenderNameOperationCompleted, userState)
         End Sub
 
         Private Sub OnsetSMSSenderNameOperationCompleted(ByVal e As Object)
@@ -470,10 +441,10 @@ Namespace CDBlock
 
         '''<remarks/>
         Public Overloads Sub DeleteSMSSenderNameAsync(ByVal SenderID As Double, ByVal CompanyID As Short, ByVal Place As Short, ByVal userState As Object)
-            If (Me.nf Is Nothing) Then
-                Me.nf = AddressOf Me.OnDeleteSMSSenderNameOperationCompleted
+            If (Me.DeleteSMSSenderNameOperationCompleted Is Nothing) Then
+                Me.DeleteSMSSenderNameOperationCompleted = AddressOf Me.OnDeleteSMSSenderNameOperationCompleted
             End If
-            Me.InvokeAsync("DeleteSMSSenderName", New Object() {SenderID, CompanyID, Place}, Me.nf, userState)
+            Me.InvokeAsync("DeleteSMSSenderName", New Object() {SenderID, CompanyID, Place}, Me.DeleteSMSSenderNameOperationCompleted, userState)
         End Sub
 
         Private Sub OnDeleteSMSSenderNameOperationCompleted(ByVal e As Object)
@@ -502,10 +473,10 @@ Namespace CDBlock
         Public Overloads Sub getPayrollActivationDateAsync(ByVal CDKey As String, ByVal userState As Object)
             ' Each operation has its own delegate field, so completions of different operations
             ' never share a handler. A new operation needs its own field and handler.
-            If (Me.ng Is Nothing) Then
-                Me.ng = AddressOf Me.OngetPayrollActivationDateOperationCompleted
+            If (Me.getPayrollActivationDateOperationCompleted Is Nothing) Then
+                Me.getPayrollActivationDateOperationCompleted = AddressOf Me.OngetPayrollActivationDateOperationCompleted
             End If
-            Me.InvokeAsync("getPayrollActivationDate", New Object() {CDKey}, Me.ng, userState)
+            Me.InvokeAsync("getPayrollActivationDate", New Object() {CDKey}, Me.getPayrollActivationDateOperationCompleted, userState)
         End Sub
 
         ''' <summary>

@@ -8,46 +8,10 @@ Namespace CDBlock
     Partial Public Class Service1
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
-        ''' <summary>
-        ''' Each of these callback fields serves exactly one operation, in the same order as the
-        ''' events below: nv for GetOG through ok for CheckvalidityForTD. Pointing two operations at
-        ''' one field would raise the wrong completion event.
-        ''' </summary>
-        Private nv As System.Threading.SendOrPostCallback
-        
-        Private nw As System.Threading.SendOrPostCallback
-        
-        Private nx As System.Threading.SendOrPostCallback
-        
-        Private ny As System.Threading.SendOrPostCallback
-        
-        Private nz As System.Threading.SendOrPostCallback
-        
-        Private oa As System.Threading.SendOrPostCallback
-        
-        Private ob As System.Threading.SendOrPostCallback
-        
-        Private oc As System.Threading.SendOrPostCallback
-        
-        Private od As System.Threading.SendOrPostCallback
-        
-        Private oe As System.Threading.SendOrPostCallback
-        
-        ''' <summary>
-        ''' Of is a Visual Basic keyword, so the field name must stay in brackets wherever it is
-        ''' used.
-        ''' </summary>
-        Private [of] As System.Threading.SendOrPostCallback
-        
-        Private og As System.Threading.SendOrPostCallback
-        
-        Private oh As System.Threading.SendOrPostCallback
-        
-        Private oi As System.Threading.SendOrPostCallback
-        
-        Private oj As System.Threading.SendOrPostCallback
-        
-        Private ok As System.Threading.SendOrPostCallback
+        ' Each callback field used here serves exactly one operation and is declared in
+        ' Service1.vb: GetOGOperationCompleted for GetOG through CheckvalidityForTDOperationCompleted
+        ' for CheckvalidityForTD. Pointing two operations at one field would raise the wrong
+        ' completion event.
         
         '''<remarks/>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/GetOG", ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped, RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal), _
@@ -75,8 +39,8 @@ Namespace CDBlock
         Public Sub GetOGAsync(ByVal str As String, ByVal userState As Object)
             ' The delegate is created on first use and then reused by every later call. At worst,
             ' a race between two threads creates an equal delegate to the same handler.
-            If (Me.nv Is Nothing) Then
-                Me.nv = AddressOf Me.OnGetOGOperationCompleted
+            If (Me.GetOGOperationCompleted Is Nothing) Then
+                Me.GetOGOperationCompleted = AddressOf Me.OnGetOGOperationCompleted
             End If
             ' InvokeAsync captures the SynchronizationContext of the calling thread. Started from
             ' the Windows Forms UI thread, OnGetOGOperationCompleted and the GetOGCompleted event
@@ -84,7 +48,7 @@ Namespace CDBlock
             ' userState identifies the pending call, so two calls outstanding at once with the
             ' same userState raise ArgumentException; give overlapping calls distinct state
             ' objects.
-            Me.InvokeAsync("GetOG", New Object(0) {str}, Me.nv, userState)
+            Me.InvokeAsync("GetOG", New Object(0) {str}, Me.GetOGOperationCompleted, userState)
         End Sub
         
         Private Sub OnGetOGOperationCompleted(ByVal arg As Object)
@@ -117,12 +81,12 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub CheckCDKeyGSTAsync(ByVal CdKey As String, ByVal userState As Object)
-            If (Me.nw Is Nothing) Then
-                Me.nw = AddressOf Me.OnCheckCDKeyGSTOperationCompleted
+            If (Me.CheckCDKeyGSTOperationCompleted Is Nothing) Then
+                Me.CheckCDKeyGSTOperationCompleted = AddressOf Me.OnCheckCDKeyGSTOperationCompleted
             End If
-            ' The nw delegate is cached on first use; overlapping calls need distinct userState
-            ' objects.
-            Me.InvokeAsync("CheckCDKeyGST", New Object(0) {CdKey}, Me.nw, userState)
+            ' The CheckCDKeyGSTOperationCompleted delegate is cached on first use; overlapping
+            ' calls need distinct userState objects.
+            Me.InvokeAsync("CheckCDKeyGST", New Object(0) {CdKey}, Me.CheckCDKeyGSTOperationCompleted, userState)
         End Sub
         
         Private Sub OnCheckCDKeyGSTOperationCompleted(ByVal arg As Object)
@@ -151,12 +115,12 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub SendMailwithAttachmentAsync(ByVal From As String, ByVal ToString As String, ByVal Subject As String, ByVal Body As String, ByVal userState As Object)
-            If (Me.nx Is Nothing) Then
-                Me.nx = AddressOf Me.OnSendMailwithAttachmentOperationCompleted
+            If (Me.SendMailwithAttachmentOperationCompleted Is Nothing) Then
+                Me.SendMailwithAttachmentOperationCompleted = AddressOf Me.OnSendMailwithAttachmentOperationCompleted
             End If
-            ' The nx delegate is cached on first use; the argument order matches
-            ' SendMailwithAttachment, with four slots from New Object(3).
-            Me.InvokeAsync("SendMailwithAttachment", New Object(3) {From, ToString, Subject, Body}, Me.nx, userState)
+            ' The SendMailwithAttachmentOperationCompleted delegate is cached on first use; the
+            ' argument order matches SendMailwithAttachment, with four slots from New Object(3).
+            Me.InvokeAsync("SendMailwithAttachment", New Object(3) {From, ToString, Subject, Body}, Me.SendMailwithAttachmentOperationCompleted, userState)
         End Sub
         
         Private Sub OnSendMailwithAttachmentOperationCompleted(ByVal arg As Object)
@@ -185,10 +149,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub BindPatchProductMasterAsync(ByVal userState As Object)
-            If (Me.ny Is Nothing) Then
-                Me.ny = AddressOf Me.OnBindPatchProductMasterOperationCompleted
+            If (Me.BindPatchProductMasterOperationCompleted Is Nothing) Then
+                Me.BindPatchProductMasterOperationCompleted = AddressOf Me.OnBindPatchProductMasterOperationCompleted
             End If
-            Me.InvokeAsync("BindPatchProductMaster", New Object(-1) {}, Me.ny, userState)
+            Me.InvokeAsync("BindPatchProductMaster", New Object(-1) {}, Me.BindPatchProductMasterOperationCompleted, userState)
         End Sub
         
         Private Sub OnBindPatchProductMasterOperationCompleted(ByVal arg As Object)
@@ -213,11 +177,11 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub SendMailAsync(ByVal From As String, ByVal ToString As String, ByVal Subject As String, ByVal Body As String, ByVal userState As Object)
-            If (Me.nz Is Nothing) Then
-                Me.nz = AddressOf Me.OnSendMailOperationCompleted
+            If (Me.SendMailOperationCompleted Is Nothing) Then
+                Me.SendMailOperationCompleted = AddressOf Me.OnSendMailOperationCompleted
             End If
             ' The argument order matches SendMail: From, ToString, Subject, Body.
-            Me.InvokeAsync("SendMail", New Object(3) {From, ToString, Subject, Body}, Me.nz, userState)
+            Me.InvokeAsync("SendMail", New Object(3) {From, ToString, Subject, Body}, Me.SendMailOperationCompleted, userState)
         End Sub
         
         Private Sub OnSendMailOperationCompleted(ByVal arg As Object)
@@ -246,11 +210,11 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub UpdateSetupDownloadRequestAsync(ByVal email As String, ByVal mobile As Decimal, ByVal proname As String, ByVal userState As Object)
-            If (Me.oa Is Nothing) Then
-                Me.oa = AddressOf Me.OnUpdateSetupDownloadRequestOperationCompleted
+            If (Me.UpdateSetupDownloadRequestOperationCompleted Is Nothing) Then
+                Me.UpdateSetupDownloadRequestOperationCompleted = AddressOf Me.OnUpdateSetupDownloadRequestOperationCompleted
             End If
             ' The order is email, mobile, proname, matching the synchronous form.
-            Me.InvokeAsync("UpdateSetupDownloadRequest", New Object(2) {email, mobile, proname}, Me.oa, userState)
+            Me.InvokeAsync("UpdateSetupDownloadRequest", New Object(2) {email, mobile, proname}, Me.UpdateSetupDownloadRequestOperationCompleted, userState)
         End Sub
         
         Private Sub OnUpdateSetupDownloadRequestOperationCompleted(ByVal arg As Object)
@@ -280,10 +244,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub SaveDetailExtAsync(ByVal info As SoftwareInfo_Ext, ByVal userState As Object)
-            If (Me.ob Is Nothing) Then
-                Me.ob = AddressOf Me.OnSaveDetailExtOperationCompleted
+            If (Me.SaveDetailExtOperationCompleted Is Nothing) Then
+                Me.SaveDetailExtOperationCompleted = AddressOf Me.OnSaveDetailExtOperationCompleted
             End If
-            Me.InvokeAsync("SaveDetailExt", New Object(0) {info}, Me.ob, userState)
+            Me.InvokeAsync("SaveDetailExt", New Object(0) {info}, Me.SaveDetailExtOperationCompleted, userState)
         End Sub
         
         Private Sub OnSaveDetailExtOperationCompleted(ByVal arg As Object)
@@ -311,10 +275,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub SaveDetailAsync(ByVal info As softwareinfo, ByVal userState As Object)
-            If (Me.oc Is Nothing) Then
-                Me.oc = AddressOf Me.OnSaveDetailOperationCompleted
+            If (Me.SaveDetailOperationCompleted Is Nothing) Then
+                Me.SaveDetailOperationCompleted = AddressOf Me.OnSaveDetailOperationCompleted
             End If
-            Me.InvokeAsync("SaveDetail", New Object(0) {info}, Me.oc, userState)
+            Me.InvokeAsync("SaveDetail", New Object(0) {info}, Me.SaveDetailOperationCompleted, userState)
         End Sub
         
         Private Sub OnSaveDetailOperationCompleted(ByVal arg As Object)
@@ -340,10 +304,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub CheckDAsync(ByVal str As String, ByVal forceD As Boolean, ByVal userState As Object)
-            If (Me.od Is Nothing) Then
-                Me.od = AddressOf Me.OnCheckDOperationCompleted
+            If (Me.CheckDOperationCompleted Is Nothing) Then
+                Me.CheckDOperationCompleted = AddressOf Me.OnCheckDOperationCompleted
             End If
-            Me.InvokeAsync("CheckD", New Object(1) {str, forceD}, Me.od, userState)
+            Me.InvokeAsync("CheckD", New Object(1) {str, forceD}, Me.CheckDOperationCompleted, userState)
         End Sub
         
         Private Sub OnCheckDOperationCompleted(ByVal arg As Object)
@@ -369,10 +333,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub CreateSetupDownloadRequestAsync(ByVal userState As Object)
-            If (Me.oe Is Nothing) Then
-                Me.oe = AddressOf Me.OnCreateSetupDownloadRequestOperationCompleted
+            If (Me.CreateSetupDownloadRequestOperationCompleted Is Nothing) Then
+                Me.CreateSetupDownloadRequestOperationCompleted = AddressOf Me.OnCreateSetupDownloadRequestOperationCompleted
             End If
-            Me.InvokeAsync("CreateSetupDownloadRequest", New Object(-1) {}, Me.oe, userState)
+            Me.InvokeAsync("CreateSetupDownloadRequest", New Object(-1) {}, Me.CreateSetupDownloadRequestOperationCompleted, userState)
         End Sub
         
         Private Sub OnCreateSetupDownloadRequestOperationCompleted(ByVal arg As Object)
@@ -399,10 +363,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub CheckRequestAsync(ByVal email As String, ByVal mobile As Decimal, ByVal userState As Object)
-            If (Me.[of] Is Nothing) Then
-                Me.[of] = AddressOf Me.OnCheckRequestOperationCompleted
+            If (Me.CheckRequestOperationCompleted Is Nothing) Then
+                Me.CheckRequestOperationCompleted = AddressOf Me.OnCheckRequestOperationCompleted
             End If
-            Me.InvokeAsync("CheckRequest", New Object(1) {email, mobile}, Me.[of], userState)
+            Me.InvokeAsync("CheckRequest", New Object(1) {email, mobile}, Me.CheckRequestOperationCompleted, userState)
         End Sub
         
         Private Sub OnCheckRequestOperationCompleted(ByVal arg As Object)
@@ -429,10 +393,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub GetSrvDateAsync(ByVal userState As Object)
-            If (Me.og Is Nothing) Then
-                Me.og = AddressOf Me.OnGetSrvDateOperationCompleted
+            If (Me.GetSrvDateOperationCompleted Is Nothing) Then
+                Me.GetSrvDateOperationCompleted = AddressOf Me.OnGetSrvDateOperationCompleted
             End If
-            Me.InvokeAsync("GetSrvDate", New Object(-1) {}, Me.og, userState)
+            Me.InvokeAsync("GetSrvDate", New Object(-1) {}, Me.GetSrvDateOperationCompleted, userState)
         End Sub
         
         Private Sub OnGetSrvDateOperationCompleted(ByVal arg As Object)
@@ -459,10 +423,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub CheckLicPeriodAsync(ByVal Key As String, ByVal userState As Object)
-            If (Me.oh Is Nothing) Then
-                Me.oh = AddressOf Me.OnCheckLicPeriodOperationCompleted
+            If (Me.CheckLicPeriodOperationCompleted Is Nothing) Then
+                Me.CheckLicPeriodOperationCompleted = AddressOf Me.OnCheckLicPeriodOperationCompleted
             End If
-            Me.InvokeAsync("CheckLicPeriod", New Object(0) {Key}, Me.oh, userState)
+            Me.InvokeAsync("CheckLicPeriod", New Object(0) {Key}, Me.CheckLicPeriodOperationCompleted, userState)
         End Sub
         
         Private Sub OnCheckLicPeriodOperationCompleted(ByVal arg As Object)
@@ -489,10 +453,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub CheckModuleAsync(ByVal Key As String, ByVal userState As Object)
-            If (Me.oi Is Nothing) Then
-                Me.oi = AddressOf Me.OnCheckModuleOperationCompleted
+            If (Me.CheckModuleOperationCompleted Is Nothing) Then
+                Me.CheckModuleOperationCompleted = AddressOf Me.OnCheckModuleOperationCompleted
             End If
-            Me.InvokeAsync("CheckModule", New Object(0) {Key}, Me.oi, userState)
+            Me.InvokeAsync("CheckModule", New Object(0) {Key}, Me.CheckModuleOperationCompleted, userState)
         End Sub
         
         Private Sub OnCheckModuleOperationCompleted(ByVal arg As Object)
@@ -518,10 +482,10 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub CheckSrvNewAsync(ByVal Key As String, ByVal userState As Object)
-            If (Me.oj Is Nothing) Then
-                Me.oj = AddressOf Me.OnCheckSrvNewOperationCompleted
+            If (Me.CheckSrvNewOperationCompleted Is Nothing) Then
+                Me.CheckSrvNewOperationCompleted = AddressOf Me.OnCheckSrvNewOperationCompleted
             End If
-            Me.InvokeAsync("CheckSrvNew", New Object(0) {Key}, Me.oj, userState)
+            Me.InvokeAsync("CheckSrvNew", New Object(0) {Key}, Me.CheckSrvNewOperationCompleted, userState)
         End Sub
         
         Private Sub OnCheckSrvNewOperationCompleted(ByVal arg As Object)
@@ -550,11 +514,11 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Sub CheckvalidityForTDAsync(ByVal Key() As Byte, ByVal userState As Object)
-            If (Me.ok Is Nothing) Then
-                Me.ok = AddressOf Me.OnCheckvalidityForTDOperationCompleted
+            If (Me.CheckvalidityForTDOperationCompleted Is Nothing) Then
+                Me.CheckvalidityForTDOperationCompleted = AddressOf Me.OnCheckvalidityForTDOperationCompleted
             End If
             ' The byte array is passed as a single argument; New Object(0) has one slot.
-            Me.InvokeAsync("CheckvalidityForTD", New Object(0) {Key}, Me.ok, userState)
+            Me.InvokeAsync("CheckvalidityForTD", New Object(0) {Key}, Me.CheckvalidityForTDOperationCompleted, userState)
         End Sub
         
         Private Sub OnCheckvalidityForTDOperationCompleted(ByVal arg As Object)

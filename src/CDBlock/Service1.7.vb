@@ -6,37 +6,10 @@ Namespace CDBlock
 Partial Public Class Service1
     Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
     
-    ''' <summary>
-    ''' Each of these fields caches the completion callback for one operation. The matching Async
-    ''' overload fills it on first use and hands it to InvokeAsync. InvokeAsync posts it back
-    ''' through the synchronization context current at the call, so a call started on a Windows
-    ''' Forms thread raises its completed event on that thread.
-    ''' </summary>
-    Private pd As System.Threading.SendOrPostCallback
-    
-    Private pe As System.Threading.SendOrPostCallback
-    
-    Private pf As System.Threading.SendOrPostCallback
-    
-    Private pg As System.Threading.SendOrPostCallback
-    
-    Private ph As System.Threading.SendOrPostCallback
-    
-    Private pi As System.Threading.SendOrPostCallback
-    
-    Private pj As System.Threading.SendOrPostCallback
-    
-    Private pk As System.Threading.SendOrPostCallback
-    
-    Private pl As System.Threading.SendOrPostCallback
-    
-    Private pm As System.Threading.SendOrPostCallback
-    
-    Private pn As System.Threading.SendOrPostCallback
-    
-    Private po As System.Threading.SendOrPostCallback
-    
-    Private pp As System.Threading.SendOrPostCallback
+    ' Each operation's <Operation>OperationCompleted field, declared in Service1.vb, caches its
+    ' completion callback. The matching Async overload fills it on first use and hands it to
+    ' InvokeAsync. InvokeAsync posts it back through the synchronization context current at the
+    ' call, so a call started on a Windows Forms thread raises its completed event on that thread.
     
     '''<remarks/>
     Private Sub OnSendAllMailCompleted(ByVal e As Object)
@@ -76,13 +49,13 @@ Partial Public Class Service1
     Public Overloads Sub SendAllMail_WithTableAsync(ByVal strProductID As Double, ByVal strStartSl As Double, ByVal strToSl As Double, ByVal FromField As String, ByVal Subject As String, ByVal Body As String, ByVal UserName As String, ByVal userState As Object)
         ' The delegate is created only when the field is still Nothing. Later async calls on this
         ' instance reuse it instead of building a new one each time.
-        If (Me.pd Is Nothing) Then
-            Me.pd = AddressOf Me.OnSendAllMail_WithTableCompleted
+        If (Me.SendAllMail_WithTableOperationCompleted Is Nothing) Then
+            Me.SendAllMail_WithTableOperationCompleted = AddressOf Me.OnSendAllMail_WithTableCompleted
         End If
         ' The async call uses the metadata of the synchronous SendAllMail_WithTable method. That
         ' method's attribute and signature define the request even when only the Async overloads
         ' are called, so keep all three signatures in step.
-        Me.InvokeAsync("SendAllMail_WithTable", New Object() {strProductID, strStartSl, strToSl, FromField, Subject, Body, UserName}, Me.pd, userState)
+        Me.InvokeAsync("SendAllMail_WithTable", New Object() {strProductID, strStartSl, strToSl, FromField, Subject, Body, UserName}, Me.SendAllMail_WithTableOperationCompleted, userState)
     End Sub
 
     '''<remarks/>
@@ -109,12 +82,12 @@ Partial Public Class Service1
 
     '''<remarks/>
     Public Overloads Sub AddAllMailsAsync(ByVal alist_Emails As String, ByVal ProductID As Double, ByVal userState As Object)
-        If (Me.pe Is Nothing) Then
-            Me.pe = AddressOf Me.OnAddAllMailsCompleted
+        If (Me.AddAllMailsOperationCompleted Is Nothing) Then
+            Me.AddAllMailsOperationCompleted = AddressOf Me.OnAddAllMailsCompleted
         End If
         ' The request matches the blocking call's two-element array. The name string, not the
         ' callback, decides which operation the server receives.
-        Me.InvokeAsync("AddAllMails", New Object(1) {alist_Emails, ProductID}, Me.pe, userState)
+        Me.InvokeAsync("AddAllMails", New Object(1) {alist_Emails, ProductID}, Me.AddAllMailsOperationCompleted, userState)
     End Sub
 
     '''<remarks/>
@@ -144,10 +117,10 @@ Partial Public Class Service1
 
     '''<remarks/>
     Public Overloads Sub getClientAsync(ByVal CDKEY As String, ByVal publicToken As String, ByVal userState As Object)
-        If (Me.pf Is Nothing) Then
-            Me.pf = AddressOf Me.OngetClientCompleted
+        If (Me.getClientOperationCompleted Is Nothing) Then
+            Me.getClientOperationCompleted = AddressOf Me.OngetClientCompleted
         End If
-        Me.InvokeAsync("getClient", New Object() {CDKEY, publicToken}, Me.pf, userState)
+        Me.InvokeAsync("getClient", New Object() {CDKEY, publicToken}, Me.getClientOperationCompleted, userState)
     End Sub
 
     '''<remarks/>
@@ -173,10 +146,10 @@ Partial Public Class Service1
 
     '''<remarks/>
     Public Overloads Sub InsertbVATFeedBackAsync(ByVal Name As String, ByVal CompanyName As String, ByVal Address As String, ByVal Phone As String, ByVal Mobile As String, ByVal Email As String, ByVal userState As Object)
-        If (Me.pg Is Nothing) Then
-            Me.pg = AddressOf Me.OnInsertbVATFeedBackCompleted
+        If (Me.InsertbVATFeedBackOperationCompleted Is Nothing) Then
+            Me.InsertbVATFeedBackOperationCompleted = AddressOf Me.OnInsertbVATFeedBackCompleted
         End If
-        Me.InvokeAsync("InsertbVATFeedBack", New Object(5) {Name, CompanyName, Address, Phone, Mobile, Email}, Me.pg, userState)
+        Me.InvokeAsync("InsertbVATFeedBack", New Object(5) {Name, CompanyName, Address, Phone, Mobile, Email}, Me.InsertbVATFeedBackOperationCompleted, userState)
     End Sub
 
     '''<remarks/>
@@ -202,10 +175,10 @@ Partial Public Class Service1
 
     '''<remarks/>
     Public Overloads Sub InsertDemoFeedbackAsync(ByVal ContactPerson As String, ByVal CompanyName As String, ByVal Address As String, ByVal Phone As String, ByVal Mobile As String, ByVal Email As String, ByVal Product As String, ByVal ExistingCustomer As Double, ByVal ExecutiveName As String, ByVal DemoFor As String, ByVal userState As Object)
-        If (Me.ph Is Nothing) Then
-            Me.ph = AddressOf Me.OnInsertDemoFeedbackCompleted
+        If (Me.InsertDemoFeedbackOperationCompleted Is Nothing) Then
+            Me.InsertDemoFeedbackOperationCompleted = AddressOf Me.OnInsertDemoFeedbackCompleted
         End If
-        Me.InvokeAsync("InsertDemoFeedback", New Object(9) {ContactPerson, CompanyName, Address, Phone, Mobile, Email, Product, ExistingCustomer, ExecutiveName, DemoFor}, Me.ph, userState)
+        Me.InvokeAsync("InsertDemoFeedback", New Object(9) {ContactPerson, CompanyName, Address, Phone, Mobile, Email, Product, ExistingCustomer, ExecutiveName, DemoFor}, Me.InsertDemoFeedbackOperationCompleted, userState)
     End Sub
 
     '''<remarks/>
@@ -232,10 +205,10 @@ Partial Public Class Service1
 
     '''<remarks/>
     Public Overloads Sub getBalanceSMSAsync(ByVal CompanyID As Short, ByVal userState As Object)
-        If (Me.pi Is Nothing) Then
-            Me.pi = AddressOf Me.OngetBalanceSMSCompleted
+        If (Me.getBalanceSMSOperationCompleted Is Nothing) Then
+            Me.getBalanceSMSOperationCompleted = AddressOf Me.OngetBalanceSMSCompleted
         End If
-        Me.InvokeAsync("getBalanceSMS", New Object() {CompanyID}, Me.pi, userState)
+        Me.InvokeAsync("getBalanceSMS", New Object() {CompanyID}, Me.getBalanceSMSOperationCompleted, userState)
     End Sub
 
     '''<remarks/>
@@ -260,10 +233,10 @@ Partial Public Class Service1
 
     '''<remarks/>
     Public Overloads Sub newgetBalanceSMSAsync(ByVal CompanyID As Short, ByVal Place As Short, ByVal userState As Object)
-        If (Me.pj Is Nothing) Then
-            Me.pj = AddressOf Me.OnnewgetBalanceSMSCompleted
+        If (Me.newgetBalanceSMSOperationCompleted Is Nothing) Then
+            Me.newgetBalanceSMSOperationCompleted = AddressOf Me.OnnewgetBalanceSMSCompleted
         End If
-        Me.InvokeAsync("newgetBalanceSMS", New Object() {CompanyID, Place}, Me.pj, userState)
+        Me.InvokeAsync("newgetBalanceSMS", New Object() {CompanyID, Place}, Me.newgetBalanceSMSOperationCompleted, userState)
     End Sub
 
     '''<remarks/>
@@ -289,10 +262,10 @@ Partial Public Class Service1
 
     '''<remarks/>
     Public Overloads Sub SendBulkSMSWithoutDeleteAsync(ByVal CompanyID As Short, ByVal MobileDetail As String, ByVal AdminId As Double, ByVal TextMsg As String, ByVal sender As String, ByVal RelianceSenderNo As String, ByVal Salutation As String, ByVal userState As Object)
-        If (Me.pk Is Nothing) Then
-            Me.pk = AddressOf Me.OnSendBulkSMSWithoutDeleteCompleted
+        If (Me.SendBulkSMSWithoutDeleteOperationCompleted Is Nothing) Then
+            Me.SendBulkSMSWithoutDeleteOperationCompleted = AddressOf Me.OnSendBulkSMSWithoutDeleteCompleted
         End If
-        Me.InvokeAsync("SendBulkSMSWithoutDelete", New Object(6) {CompanyID, MobileDetail, AdminId, TextMsg, sender, RelianceSenderNo, Salutation}, Me.pk, userState)
+        Me.InvokeAsync("SendBulkSMSWithoutDelete", New Object(6) {CompanyID, MobileDetail, AdminId, TextMsg, sender, RelianceSenderNo, Salutation}, Me.SendBulkSMSWithoutDeleteOperationCompleted, userState)
     End Sub
 
     '''<remarks/>
@@ -318,10 +291,10 @@ Partial Public Class Service1
 
     '''<remarks/>
     Public Overloads Sub SendBulkSMSWithoutDeletenewAsync(ByVal CompanyID As Short, ByVal MobileDetail As SMSDetail, ByVal AdminId As Double, ByVal TextMsg As String, ByVal sender As String, ByVal RelianceSenderNo As String, ByVal Salutation As String, ByVal userState As Object)
-        If (Me.pl Is Nothing) Then
-            Me.pl = AddressOf Me.OnSendBulkSMSWithoutDeletenewCompleted
+        If (Me.SendBulkSMSWithoutDeletenewOperationCompleted Is Nothing) Then
+            Me.SendBulkSMSWithoutDeletenewOperationCompleted = AddressOf Me.OnSendBulkSMSWithoutDeletenewCompleted
         End If
-        Me.InvokeAsync("SendBulkSMSWithoutDeletenew", New Object(6) {CompanyID, MobileDetail, AdminId, TextMsg, sender, RelianceSenderNo, Salutation}, Me.pl, userState)
+        Me.InvokeAsync("SendBulkSMSWithoutDeletenew", New Object(6) {CompanyID, MobileDetail, AdminId, TextMsg, sender, RelianceSenderNo, Salutation}, Me.SendBulkSMSWithoutDeletenewOperationCompleted, userState)
     End Sub
 
     '''<remarks/>
@@ -346,10 +319,10 @@ Partial Public Class Service1
 
     '''<remarks/>
     Public Overloads Sub ActivateSenderIDAsync(ByVal SenderName As String, ByVal userState As Object)
-        If (Me.pm Is Nothing) Then
-            Me.pm = AddressOf Me.OnActivateSenderIDCompleted
+        If (Me.ActivateSenderIDOperationCompleted Is Nothing) Then
+            Me.ActivateSenderIDOperationCompleted = AddressOf Me.OnActivateSenderIDCompleted
         End If
-        Me.InvokeAsync("ActivateSenderID", New Object() {SenderName}, Me.pm, userState)
+        Me.InvokeAsync("ActivateSenderID", New Object() {SenderName}, Me.ActivateSenderIDOperationCompleted, userState)
     End Sub
 
     '''<remarks/>
@@ -373,10 +346,10 @@ Partial Public Class Service1
 
     '''<remarks/>
     Public Overloads Sub SendBulkSMSAsync(ByVal CompanyID As Short, ByVal MobileDetail As String, ByVal AdminId As Double, ByVal TextMsg As String, ByVal sender As String, ByVal RelianceSenderNo As String, ByVal Salutation As String, ByVal userState As Object)
-        If (Me.pn Is Nothing) Then
-            Me.pn = AddressOf Me.OnSendBulkSMSCompleted
+        If (Me.SendBulkSMSOperationCompleted Is Nothing) Then
+            Me.SendBulkSMSOperationCompleted = AddressOf Me.OnSendBulkSMSCompleted
         End If
-        Me.InvokeAsync("SendBulkSMS", New Object(6) {CompanyID, MobileDetail, AdminId, TextMsg, sender, RelianceSenderNo, Salutation}, Me.pn, userState)
+        Me.InvokeAsync("SendBulkSMS", New Object(6) {CompanyID, MobileDetail, AdminId, TextMsg, sender, RelianceSenderNo, Salutation}, Me.SendBulkSMSOperationCompleted, userState)
     End Sub
 
     '''<remarks/>
@@ -401,10 +374,10 @@ Partial Public Class Service1
 
     '''<remarks/>
     Public Overloads Sub SendPendingSMSNewAsync(ByVal CompanyID As Short, ByVal Place As Short, ByVal userState As Object)
-        If (Me.po Is Nothing) Then
-            Me.po = AddressOf Me.OnSendPendingSMSNewCompleted
+        If (Me.SendPendingSMSNewOperationCompleted Is Nothing) Then
+            Me.SendPendingSMSNewOperationCompleted = AddressOf Me.OnSendPendingSMSNewCompleted
         End If
-        Me.InvokeAsync("SendPendingSMSNew", New Object(1) {CompanyID, Place}, Me.po, userState)
+        Me.InvokeAsync("SendPendingSMSNew", New Object(1) {CompanyID, Place}, Me.SendPendingSMSNewOperationCompleted, userState)
     End Sub
 
     '''<remarks/>
@@ -429,10 +402,10 @@ Partial Public Class Service1
 
     '''<remarks/>
     Public Overloads Sub SendPendingSMSAsync(ByVal CompanyID As Short, ByVal userState As Object)
-        If (Me.pp Is Nothing) Then
-            Me.pp = AddressOf Me.OnSendPendingSMSCompleted
+        If (Me.SendPendingSMSOperationCompleted Is Nothing) Then
+            Me.SendPendingSMSOperationCompleted = AddressOf Me.OnSendPendingSMSCompleted
         End If
-        Me.InvokeAsync("SendPendingSMS", New Object(0) {CompanyID}, Me.pp, userState)
+        Me.InvokeAsync("SendPendingSMS", New Object(0) {CompanyID}, Me.SendPendingSMSOperationCompleted, userState)
     End Sub
 
     '''<remarks/>

@@ -13,42 +13,22 @@ Namespace CDBlock
     Partial Public Class Service1
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
-        ''' <summary>
-        ''' Each of the ten callback fields below belongs to exactly one async operation. It is
-        ''' created on first use and reused for every later call of that operation. If two
-        ''' operations shared one field, the handler assigned first would stay, and the second
-        ''' operation's completions would raise the wrong event.
-        ''' </summary>
-        Private pq As System.Threading.SendOrPostCallback
-        
-        Private pr As System.Threading.SendOrPostCallback
-        
-        Private ps As System.Threading.SendOrPostCallback
-        
-        Private pt As System.Threading.SendOrPostCallback
-        
-        Private pu As System.Threading.SendOrPostCallback
-        
-        Private pv As System.Threading.SendOrPostCallback
-        
-        Private pw As System.Threading.SendOrPostCallback
-        
-        Private px As System.Threading.SendOrPostCallback
-        
-        Private py As System.Threading.SendOrPostCallback
-        
-        Private pz As System.Threading.SendOrPostCallback
+        ' Each Async overload below uses its own <Operation>OperationCompleted field, declared in
+        ' Service1.vb, which belongs to exactly that operation. It is created on first use and
+        ' reused for every later call of that operation. If two operations shared one field, the
+        ' handler assigned first would stay, and the second operation's completions would raise
+        ' the wrong event.
         
         '''<remarks/>
         Public Overloads Sub GetPendingSMSAsync(ByVal CompanyID As Decimal, ByVal userState As Object)
-            If (Me.pq Is Nothing) Then
-                Me.pq = AddressOf Me.OnGetPendingSMSOperationCompleted
+            If (Me.GetPendingSMSOperationCompleted Is Nothing) Then
+                Me.GetPendingSMSOperationCompleted = AddressOf Me.OnGetPendingSMSOperationCompleted
             End If
             ' New Object(0) declares an upper bound of 0, so this array holds exactly one
-            ' argument. InvokeAsync returns at once. The result comes back through pq on the
-            ' synchronization context captured when the call started; in Windows Forms that is the
-            ' thread that called this method.
-            Me.InvokeAsync("GetPendingSMS", New Object(0) {CompanyID}, Me.pq, userState)
+            ' argument. InvokeAsync returns at once. The result comes back through
+            ' GetPendingSMSOperationCompleted on the synchronization context captured when the call
+            ' started; in Windows Forms that is the thread that called this method.
+            Me.InvokeAsync("GetPendingSMS", New Object(0) {CompanyID}, Me.GetPendingSMSOperationCompleted, userState)
         End Sub
         
         Private Sub OnGetPendingSMSOperationCompleted(ByVal e As Object)
@@ -80,12 +60,12 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub newGetPendingSMSAsync(ByVal CompanyID As Decimal, ByVal place As Short, ByVal userState As Object)
-            If (Me.pr Is Nothing) Then
-                Me.pr = AddressOf Me.OnnewGetPendingSMSOperationCompleted
+            If (Me.newGetPendingSMSOperationCompleted Is Nothing) Then
+                Me.newGetPendingSMSOperationCompleted = AddressOf Me.OnnewGetPendingSMSOperationCompleted
             End If
             ' New Object(1) sets an upper bound of 1, which gives the two slots that CompanyID and
             ' place fill.
-            Me.InvokeAsync("newGetPendingSMS", New Object(1) {CompanyID, place}, Me.pr, userState)
+            Me.InvokeAsync("newGetPendingSMS", New Object(1) {CompanyID, place}, Me.newGetPendingSMSOperationCompleted, userState)
         End Sub
         
         Private Sub OnnewGetPendingSMSOperationCompleted(ByVal e As Object)
@@ -115,12 +95,12 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub UpdateSMSCreditAsync(ByVal CompanyID As Short, ByVal CreditedValue As Double, ByVal CreditedBy As String, ByVal userState As Object)
-            If (Me.ps Is Nothing) Then
-                Me.ps = AddressOf Me.OnUpdateSMSCreditOperationCompleted
+            If (Me.UpdateSMSCreditOperationCompleted Is Nothing) Then
+                Me.UpdateSMSCreditOperationCompleted = AddressOf Me.OnUpdateSMSCreditOperationCompleted
             End If
             ' The three arguments keep the order of the synchronous UpdateSMSCredit, so both paths
             ' send the same request.
-            Me.InvokeAsync("UpdateSMSCredit", New Object() {CompanyID, CreditedValue, CreditedBy}, Me.ps, userState)
+            Me.InvokeAsync("UpdateSMSCredit", New Object() {CompanyID, CreditedValue, CreditedBy}, Me.UpdateSMSCreditOperationCompleted, userState)
         End Sub
         
         Private Sub OnUpdateSMSCreditOperationCompleted(ByVal e As Object)
@@ -150,13 +130,13 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub getReportDateWiseAsync(ByVal CompanyID As Double, ByVal Fromdate As Double, ByVal Todate As Double, ByVal Place As Short, ByVal userState As Object)
-            If (Me.pt Is Nothing) Then
-                Me.pt = AddressOf Me.OngetReportDateWiseOperationCompleted
+            If (Me.getReportDateWiseOperationCompleted Is Nothing) Then
+                Me.getReportDateWiseOperationCompleted = AddressOf Me.OngetReportDateWiseOperationCompleted
             End If
             ' This uses the same operation name as the synchronous four-argument overload.
             ' Changing one string without the other would split the sync and async paths onto
             ' different operations.
-            Me.InvokeAsync("newgetReportDateWise", New Object() {CompanyID, Fromdate, Todate, Place}, Me.pt, userState)
+            Me.InvokeAsync("newgetReportDateWise", New Object() {CompanyID, Fromdate, Todate, Place}, Me.getReportDateWiseOperationCompleted, userState)
         End Sub
         
         Private Sub OngetReportDateWiseOperationCompleted(ByVal e As Object)
@@ -184,12 +164,12 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub getReportDateWise1Async(ByVal CompanyID As Double, ByVal Fromdate As Double, ByVal Todate As Double, ByVal userState As Object)
-            If (Me.pu Is Nothing) Then
-                Me.pu = AddressOf Me.OngetReportDateWise1OperationCompleted
+            If (Me.getReportDateWise1OperationCompleted Is Nothing) Then
+                Me.getReportDateWise1OperationCompleted = AddressOf Me.OngetReportDateWise1OperationCompleted
             End If
             ' This sends getReportDateWise, the operation of the three-argument overload, not
             ' newgetReportDateWise.
-            Me.InvokeAsync("getReportDateWise", New Object() {CompanyID, Fromdate, Todate}, Me.pu, userState)
+            Me.InvokeAsync("getReportDateWise", New Object() {CompanyID, Fromdate, Todate}, Me.getReportDateWise1OperationCompleted, userState)
         End Sub
         
         Private Sub OngetReportDateWise1OperationCompleted(ByVal e As Object)
@@ -215,12 +195,12 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub getReportMobileNumberwiseAsync(ByVal CompanyID As Double, ByVal MobileNumber As String, ByVal Place As Short, ByVal userState As Object)
-            If (Me.pv Is Nothing) Then
-                Me.pv = AddressOf Me.OngetReportMobileNumberwiseOperationCompleted
+            If (Me.getReportMobileNumberwiseOperationCompleted Is Nothing) Then
+                Me.getReportMobileNumberwiseOperationCompleted = AddressOf Me.OngetReportMobileNumberwiseOperationCompleted
             End If
             ' The operation name must stay equal to the one the synchronous three-argument
             ' overload sends.
-            Me.InvokeAsync("newgetReportMobileNumberwise", New Object() {CompanyID, MobileNumber, Place}, Me.pv, userState)
+            Me.InvokeAsync("newgetReportMobileNumberwise", New Object() {CompanyID, MobileNumber, Place}, Me.getReportMobileNumberwiseOperationCompleted, userState)
         End Sub
         
         Private Sub OngetReportMobileNumberwiseOperationCompleted(ByVal e As Object)
@@ -247,12 +227,12 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub getReportMobileNumberwise1Async(ByVal CompanyID As Double, ByVal MobileNumber As String, ByVal userState As Object)
-            If (Me.pw Is Nothing) Then
-                Me.pw = AddressOf Me.OngetReportMobileNumberwise1OperationCompleted
+            If (Me.getReportMobileNumberwise1OperationCompleted Is Nothing) Then
+                Me.getReportMobileNumberwise1OperationCompleted = AddressOf Me.OngetReportMobileNumberwise1OperationCompleted
             End If
             ' This sends oldgetReportMobileNumberwise, matching the two-argument synchronous
             ' overload.
-            Me.InvokeAsync("oldgetReportMobileNumberwise", New Object() {CompanyID, MobileNumber}, Me.pw, userState)
+            Me.InvokeAsync("oldgetReportMobileNumberwise", New Object() {CompanyID, MobileNumber}, Me.getReportMobileNumberwise1OperationCompleted, userState)
         End Sub
         
         Private Sub OngetReportMobileNumberwise1OperationCompleted(ByVal e As Object)
@@ -278,12 +258,12 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub getReportTextwiseAsync(ByVal CompanyID As Double, ByVal Text As String, ByVal Place As Short, ByVal userState As Object)
-            If (Me.px Is Nothing) Then
-                Me.px = AddressOf Me.OngetReportTextwiseOperationCompleted
+            If (Me.getReportTextwiseOperationCompleted Is Nothing) Then
+                Me.getReportTextwiseOperationCompleted = AddressOf Me.OngetReportTextwiseOperationCompleted
             End If
             ' The operation name must stay equal to the one the synchronous three-argument
             ' overload sends.
-            Me.InvokeAsync("newgetReportTextwise", New Object() {CompanyID, Text, Place}, Me.px, userState)
+            Me.InvokeAsync("newgetReportTextwise", New Object() {CompanyID, Text, Place}, Me.getReportTextwiseOperationCompleted, userState)
         End Sub
         
         Private Sub OngetReportTextwiseOperationCompleted(ByVal e As Object)
@@ -310,11 +290,11 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub getReportTextwise1Async(ByVal CompanyID As Double, ByVal Text As String, ByVal userState As Object)
-            If (Me.py Is Nothing) Then
-                Me.py = AddressOf Me.OngetReportTextwise1OperationCompleted
+            If (Me.getReportTextwise1OperationCompleted Is Nothing) Then
+                Me.getReportTextwise1OperationCompleted = AddressOf Me.OngetReportTextwise1OperationCompleted
             End If
             ' This sends oldgetReportTextwise, matching the two-argument synchronous overload.
-            Me.InvokeAsync("oldgetReportTextwise", New Object() {CompanyID, Text}, Me.py, userState)
+            Me.InvokeAsync("oldgetReportTextwise", New Object() {CompanyID, Text}, Me.getReportTextwise1OperationCompleted, userState)
         End Sub
         
         Private Sub OngetReportTextwise1OperationCompleted(ByVal e As Object)
@@ -341,11 +321,11 @@ Namespace CDBlock
         
         '''<remarks/>
         Public Overloads Sub getReportNameWise1Async(ByVal CompanyID As Double, ByVal Name As String, ByVal Place As Short, ByVal userState As Object)
-            If (Me.pz Is Nothing) Then
-                Me.pz = AddressOf Me.OngetReportNameWise1OperationCompleted
+            If (Me.getReportNameWise1OperationCompleted Is Nothing) Then
+                Me.getReportNameWise1OperationCompleted = AddressOf Me.OngetReportNameWise1OperationCompleted
             End If
             ' This sends newgetReportNamewise, the same operation as getReportNameWise.
-            Me.InvokeAsync("newgetReportNamewise", New Object() {CompanyID, Name, Place}, Me.pz, userState)
+            Me.InvokeAsync("newgetReportNamewise", New Object() {CompanyID, Name, Place}, Me.getReportNameWise1OperationCompleted, userState)
         End Sub
         
         Private Sub OngetReportNameWise1OperationCompleted(ByVal e As Object)

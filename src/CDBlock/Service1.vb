@@ -16,9 +16,9 @@ Namespace CDBlock
         
         ''' <summary>
         ''' One callback field per web operation, named to match the OperationCompleted event
-        ''' declared further down. None is assigned in the code here, so each holds Nothing until
-        ''' something sets it. Renaming an operation means renaming its field and its event
-        ''' together.
+        ''' declared further down. Each holds Nothing until the first call of its operation's Async
+        ''' overload, which stores the completion delegate in it for later calls. Renaming an
+        ''' operation means renaming its field and its event together.
         ''' </summary>
         Private getReportNameWiseOperationCompleted As System.Threading.SendOrPostCallback
         
