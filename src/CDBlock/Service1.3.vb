@@ -72,14 +72,14 @@ Namespace CDBlock
         '''<remarks/>
         Public Overloads Sub test11Async(ByVal userState As Object)
             If (Me.test11OperationCompleted Is Nothing) Then
-                Me.test11OperationCompleted = AddressOf Me.OntestOperationCompleted
+                Me.test11OperationCompleted = AddressOf Me.Ontest11OperationCompleted
             End If
-            ' "test11" names the synchronous method above, not the handler. The handler is named
-            ' OntestOperationCompleted, so a search for test11 does not find it.
+            ' "test11" names the synchronous method above, not the handler, which is
+            ' Ontest11OperationCompleted.
             Me.InvokeAsync("test11", New Object(-1) {}, Me.test11OperationCompleted, userState)
         End Sub
         
-        Private Sub OntestOperationCompleted(ByVal e As Object)
+        Private Sub Ontest11OperationCompleted(ByVal e As Object)
             If (Not (Me.test11CompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(e,System.Web.Services.Protocols.InvokeCompletedEventArgs)
                 RaiseEvent test11Completed(Me, New test11CompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
