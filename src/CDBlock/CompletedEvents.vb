@@ -88,7 +88,7 @@ Namespace CDBlock
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -115,7 +115,7 @@ Namespace CDBlock
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -1991,7 +1991,7 @@ Namespace CDBlock
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -2018,7 +2018,7 @@ Namespace CDBlock
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class
@@ -2045,7 +2045,7 @@ Namespace CDBlock
         Public ReadOnly Property Result() As Object
             Get
                 Me.RaiseExceptionIfNecessary
-                Return CType(Me.results(0),Object)
+                Return Me.results(0)
             End Get
         End Property
     End Class

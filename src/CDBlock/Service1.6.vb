@@ -24,9 +24,9 @@ Namespace CDBlock
             ' as WebException.
             Dim results() As Object = Me.Invoke("updatevalidityForTD", New Object() {pNO, AssName})
             ' The response element is untyped, so results(0) holds whatever the XmlSerializer
-            ' built from it. This cast changes nothing, and callers must test the runtime type
+            ' built from it. It is returned as it is, and callers must test the runtime type
             ' before using the value.
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         '''<remarks/>
@@ -73,7 +73,7 @@ Namespace CDBlock
             ' Key is sent as base64 text inside the XML element, as the base64Binary attribute on
             ' the parameter requires. An empty array is sent as an empty element.
             Dim results() As Object = Me.Invoke("Checkvalidity", New Object() {Key})
-            Return CType(results(0),Object)
+            Return results(0)
         End Function
         
         '''<remarks/>
