@@ -15,8 +15,8 @@ Namespace CDBlock
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
         ''' <summary>
-        ''' One callback field per web operation, named to match the OperationCompleted event
-        ''' declared further down. Each holds Nothing until the first call of its operation's Async
+        ''' One callback field per web operation, named after the operation's Completed event,
+        ''' declared below and in Service1.EventsAndUsers.vb. Each holds Nothing until the first call of its operation's Async
         ''' overload, which stores the completion delegate in it for later calls. Renaming an
         ''' operation means renaming its field and its event together.
         ''' </summary>
